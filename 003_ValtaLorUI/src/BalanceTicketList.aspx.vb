@@ -1,0 +1,17 @@
+Imports System.Web.UI
+Imports System.Web.UI.WebControls
+Imports ValtaLor.Common
+Imports ValtaLor.Provider
+Namespace Admin
+Partial Class BalanceTicketList
+    Inherits BasePageAdmin
+	Public PageInation As New Model.PageInationSort()
+	Protected WithEvents WsSearch As WsButton
+	''' <summary>
+	''' Static constructor; Startup runs before this page is first used.
+	''' </summary>
+	Shared Sub New()
+		Global.InfaceValtaLor.Startup()
+	End Sub
+End Class
+End Namespace

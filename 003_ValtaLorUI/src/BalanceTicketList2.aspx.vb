@@ -1,0 +1,17 @@
+Imports System.Web.UI
+Imports System.Web.UI.WebControls
+Imports ValtaLor.Common
+Imports ValtaLor.Provider
+Namespace Admin
+Partial Class BalanceTicketList2
+    Inherits BasePageAdmin
+	Public PageInation As New Model.PageInation
+	Protected WithEvents WsSearch As WsButton
+	''' <summary>
+	''' Runs once per AppDomain, before the first instance of this page.
+	''' </summary>
+	Shared Sub New()
+		Global.InfaceValtaLor.Startup()
+	End Sub
+End Class
+End Namespace

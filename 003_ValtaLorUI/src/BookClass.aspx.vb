@@ -1,0 +1,25 @@
+Imports System.Web.UI
+Imports System.Web.UI.WebControls
+Imports ValtaLor.Common
+Imports ValtaLor.Provider
+Namespace Admin
+Partial Class BookClass
+    Inherits BasePageAdmin
+	Protected WithEvents edits As Panel
+	Protected WithEvents WsXml As WsButton
+	Protected WithEvents WsEdit As WsButton
+	Protected WithEvents WsState As HtmlControls.HtmlInputHidden
+	''' <summary>
+	''' A new, empty table for every request.
+	''' </summary>
+	Public Dt As New DataTable()
+	Public Sub New()
+	End Sub
+	''' <summary>
+	''' If Startup throws here, this type stays unusable until the AppDomain restarts.
+	''' </summary>
+	Shared Sub New()
+		Global.InfaceValtaLor.Startup()
+	End Sub
+End Class
+End Namespace

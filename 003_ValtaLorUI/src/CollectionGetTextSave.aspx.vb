@@ -1,0 +1,25 @@
+Imports System.Web.UI
+Imports System.Web.UI.WebControls
+Imports ValtaLor.Common
+Imports ValtaLor.Provider
+Namespace Admin
+Partial Class CollectionGetTextSave
+    Inherits BasePageAdmin
+	''' <summary>
+	''' These are instance fields, built fresh for each request, so nothing here carries over
+	''' between requests.
+	''' </summary>
+	Public CInfo As New Model.CollectionInfo()
+	Public Rule As New Model.Ws_GetDataRule()
+	Public ChapterArray As New ArrayList()
+	Public Gdt As New DataTable()
+	Public Sub New()
+	End Sub
+	''' <summary>
+	''' Shared constructor; it runs once, not on every request.
+	''' </summary>
+	Shared Sub New()
+		Global.InfaceValtaLor.Startup()
+	End Sub
+End Class
+End Namespace

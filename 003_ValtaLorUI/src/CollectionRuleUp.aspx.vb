@@ -1,0 +1,13 @@
+Imports Valtalor.Component
+Imports ValtaLor.Common
+Imports ValtaLor.Provider
+
+Namespace Admin
+''' <summary>
+''' Declares no members of its own. Its page behaviour is inherited from BasePageAdmin.
+''' </summary>
+Public Class CollectionRuleUp
+    Inherits BasePageAdmin
+
+End Class
+End Namespace

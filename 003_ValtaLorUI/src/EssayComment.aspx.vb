@@ -1,0 +1,16 @@
+Imports Valtalor.Component
+Imports ValtaLor.Common
+Imports ValtaLor.Provider
+
+Namespace Admin
+Public Class EssayComment
+    Inherits BasePageAdmin
+    ''' <summary>
+    ''' A new pager per request, used for listing comments.
+    ''' </summary>
+    Public PageInation As New ValtaLor.Model.PageInation
+
+    Protected WithEvents WsSearch As WsButton
+
+End Class
+End Namespace

@@ -1,0 +1,14 @@
+Imports ValtaLor.Provider
+
+Namespace Admin
+Partial Public Class EssayExecute
+    Inherits BasePageAdmin
+
+    ''' <summary>
+    ''' Page_Load is attached by hand here, so removing this line stops it from running.
+    ''' </summary>
+    Public Sub New()
+        AddHandler Load, AddressOf Page_Load
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,11 @@
+Imports ValtaLor.Provider
+
+Namespace Admin
+''' <summary>
+''' Declares no members of its own. Its page behaviour is inherited from BasePageAdmin.
+''' </summary>
+Public Class SystemUpdate
+    Inherits BasePageAdmin
+
+End Class
+End Namespace
