@@ -5,7 +5,7 @@ Imports ValtaLor.Provider
 Namespace Admin
 Partial Class BookLot
     Inherits BasePageAdmin
-	Protected WithEvents MakeType As DropDownList
+	Protected WithEvents MakeType As Common.DropDownList
 	''' <summary>
 	''' Runs once per AppDomain, before this page's first instance exists.
 	''' </summary>

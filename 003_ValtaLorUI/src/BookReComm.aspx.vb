@@ -7,7 +7,7 @@ Partial Class BookReComm
     Inherits BasePageAdmin
 	Protected WithEvents WsSearchA As WsButton
 	Protected WithEvents SearchType As CheckBox
-	Protected WithEvents brmid As DropDownList
+	Protected WithEvents brmid As Common.DropDownList
 	''' <summary>
 	''' BookID here is a ListBox control, not an Integer as on the Book page.
 	''' </summary>

@@ -345,7 +345,10 @@ Public Class BookInfo
     '会员点卷
     '*************************************
 
-    Public WriteOnly Property VipTicketMin() As Integer
+    Public Property VipTicketMin() As Integer
+        Get
+            Return _VipTicketMin
+        End Get
         Set(ByVal value As Integer)
             _VipTicketMin = value
         End Set
@@ -360,7 +363,10 @@ Public Class BookInfo
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public WriteOnly Property VipTicketGain() As Integer
+    Public Property VipTicketGain() As Integer
+        Get
+            Return _VipTicketGain
+        End Get
         Set(ByVal value As Integer)
             _VipTicketGain = value
         End Set

@@ -39,7 +39,10 @@ Public Class SysInfo
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public WriteOnly Property HomeUrl() As String
+    Public Property HomeUrl() As String
+        Get
+            Return _HomeUrl
+        End Get
         Set(ByVal value As String)
             _HomeUrl = value
         End Set
@@ -243,7 +246,10 @@ Public Class SysInfo
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public WriteOnly Property RootFolder() As String
+    Public Property RootFolder() As String
+        Get
+            Return _RootFolder
+        End Get
         Set(ByVal value As String)
             _RootFolder = value
         End Set
@@ -299,7 +305,10 @@ Public Class SysInfo
         End Set
     End Property
     Private _Language As Short
-    Public WriteOnly Property UrlReWrite() As Boolean
+    Public Property UrlReWrite() As Boolean
+        Get
+            Return _UrlReWrite
+        End Get
         Set(ByVal value As Boolean)
             _UrlReWrite = value
         End Set
@@ -317,6 +326,15 @@ Public Class SysInfo
     ''' Stored separately, so setting an extension does not turn rewriting on.
     ''' </summary>
     Private _UrlReWriteExtName As String
+    Public Property AspxRewriteUrlLast() As String
+        Get
+            Return _AspxRewriteUrlLast
+        End Get
+        Set(ByVal value As String)
+            _AspxRewriteUrlLast = value
+        End Set
+    End Property
+    Private _AspxRewriteUrlLast As String
     Public WriteOnly Property CheckHtml() As Boolean
         Set(ByVal value As Boolean)
             _CheckHtml = value
@@ -525,7 +543,10 @@ Public Class SysInfo
     Private _ReMarkCache As Boolean = False
     Private _SoftName As String
     Private _SoftVersion As String
-    Public WriteOnly Property IndexMake() As Boolean
+    Public Property IndexMake() As Boolean
+        Get
+            Return _IndexMake
+        End Get
         Set(ByVal value As Boolean)
             _IndexMake = value
         End Set
@@ -537,7 +558,10 @@ Public Class SysInfo
     Private _IndexMake As Boolean = False
 
 
-    Public WriteOnly Property IndexName() As String
+    Public Property IndexName() As String
+        Get
+            Return _IndexName
+        End Get
         Set(ByVal value As String)
             _IndexName = value
         End Set
@@ -548,7 +572,10 @@ Public Class SysInfo
     Private _IndexName As String = "Index.html"
 
 
-    Public WriteOnly Property IndexMakeTime() As Integer
+    Public Property IndexMakeTime() As Integer
+        Get
+            Return _IndexMakeTime
+        End Get
         Set(ByVal value As Integer)
             _IndexMakeTime = value
         End Set

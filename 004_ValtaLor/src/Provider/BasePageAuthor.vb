@@ -41,5 +41,11 @@ Namespace Provider
                 Return ((Environment.TickCount - StartTick) / 1000)
             End Get
         End Property
+        ''' <summary>
+        ''' Hands the request to the error page, which reads the error from Server.GetLastError.
+        ''' </summary>
+        Protected Sub Page_OnErr(ByVal sender As Object, ByVal e As EventArgs)
+            Server.Transfer("~/Error500.aspx")
+        End Sub
     End Class
 End Namespace

@@ -29,11 +29,11 @@ Namespace Provider
                 If Url.IndexOf("{") = -1 Then
                     Return Url
                 Else
-                    Url = Url.Replace("{PathDir}", InfoSys.PathDir)
+                    Url = Url.Replace("{PathDir}", InfoSys.RootFolder)
                     Url = Url.Replace("{Version}", "1.1")
                     ' {EX} and {ID} must be replaced in this order with the same rewrite setting,
                     ' or the query string comes out mixed.
-                    If InfoSys.EnableRewrite Then
+                    If InfoSys.UrlReWrite Then
                         Url = Url.Replace("{EX}", "")
                         Url = Url.Replace("{ID}", "-")
                     Else

@@ -11,5 +11,9 @@ Namespace Provider
         Public Sub Dispose() Implements IHttpModule.Dispose
 
         End Sub
+
+        Public Sub Init(ByVal context As HttpApplication) Implements IHttpModule.Init
+
+        End Sub
     End Class 'ConfigModule
 End Namespace

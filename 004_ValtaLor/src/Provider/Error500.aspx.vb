@@ -26,5 +26,14 @@ Public Class Error500
         AddHandler MyBase.Load, AddressOf Page_load
     End Sub
 
+    Private Sub Page_load(ByVal sender As Object, ByVal e As EventArgs)
+        ErrUrl.Text = Request.Url.ToString()
+        Dim Ex As Exception = Server.GetLastError()
+        If Not Ex Is Nothing Then
+            ErrorMessage.Text = Ex.Message
+            Server.ClearError()
+        End If
+    End Sub
+
 End Class
 End Namespace

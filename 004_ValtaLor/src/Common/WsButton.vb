@@ -3,7 +3,7 @@ Imports System.Web
 Imports System.Web.UI
 Imports System.Web.UI.WebControls
 Namespace Common
-Public Class WaitButton
+Public Class WsButton
     Inherits Button
     ''' <summary>
     ''' The field is public, so it can be written directly without going through Message.

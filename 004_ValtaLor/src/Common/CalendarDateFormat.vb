@@ -1,0 +1,5 @@
+Namespace Common
+Public Enum CalendarDateFormat
+    A = 0
+End Enum
+End Namespace

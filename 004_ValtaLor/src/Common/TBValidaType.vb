@@ -1,0 +1,5 @@
+Namespace Common
+Public Enum TBValidaType
+    A = 0
+End Enum
+End Namespace

@@ -1,0 +1,5 @@
+Namespace Model
+Public Enum HlOtherSort
+    A = 0
+End Enum
+End Namespace
