@@ -14,12 +14,16 @@ Partial Class BookClass
 	''' </summary>
 	Public Dt As New DataTable()
 	Public Sub New()
+		AddHandler Unload, AddressOf Page_UnLoad
 	End Sub
 	''' <summary>
 	''' If Startup throws here, this type stays unusable until the AppDomain restarts.
 	''' </summary>
 	Shared Sub New()
 		Global.InfaceValtaLor.Startup()
+	End Sub
+	Private Sub Page_UnLoad(ByVal sender As Object, ByVal e As EventArgs)
+		Dt.Dispose()
 	End Sub
 End Class
 End Namespace

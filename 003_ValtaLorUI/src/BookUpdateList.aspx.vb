@@ -12,9 +12,13 @@ Partial Class BookUpdateList
 	''' </summary>
 	Public Dt As New DataTable()
 	Public Sub New()
+		AddHandler Unload, AddressOf Page_UnLoad
 	End Sub
 	Shared Sub New()
 		Global.InfaceValtaLor.Startup()
+	End Sub
+	Private Sub Page_UnLoad(ByVal sender As Object, ByVal e As EventArgs)
+		Dt.Dispose()
 	End Sub
 End Class
 End Namespace

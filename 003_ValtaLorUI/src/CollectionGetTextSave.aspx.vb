@@ -14,12 +14,15 @@ Partial Class CollectionGetTextSave
 	Public ChapterArray As New ArrayList()
 	Public Gdt As New DataTable()
 	Public Sub New()
+		AddHandler Load, AddressOf Page_Load
 	End Sub
 	''' <summary>
 	''' Shared constructor; it runs once, not on every request.
 	''' </summary>
 	Shared Sub New()
 		Global.InfaceValtaLor.Startup()
+	End Sub
+	Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
 	End Sub
 End Class
 End Namespace

@@ -10,9 +10,12 @@ Partial Class CollectionOldGetSave
 	''' one.
 	''' </summary>
 	Public Sub New()
+		AddHandler Load, AddressOf Page_Load
 	End Sub
 	Shared Sub New()
 		Global.InfaceValtaLor.Startup()
+	End Sub
+	Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
 	End Sub
 End Class
 End Namespace

@@ -12,5 +12,7 @@ Partial Public Class CollectionRuleExt
         AddHandler Load, AddressOf Page_Load
     End Sub
 
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
 End Class
 End Namespace

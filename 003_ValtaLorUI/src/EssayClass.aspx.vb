@@ -21,5 +21,8 @@ Partial Public Class EssayClass
         AddHandler Unload, AddressOf Page_UnLoad
     End Sub
 
+    Private Sub Page_UnLoad(ByVal sender As Object, ByVal e As EventArgs)
+        Dt.Dispose()
+    End Sub
 End Class
 End Namespace

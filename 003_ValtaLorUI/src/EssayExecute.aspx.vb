@@ -10,5 +10,7 @@ Partial Public Class EssayExecute
     Public Sub New()
         AddHandler Load, AddressOf Page_Load
     End Sub
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
 End Class
 End Namespace

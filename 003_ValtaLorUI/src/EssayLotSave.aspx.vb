@@ -13,5 +13,7 @@ Partial Public Class EssayLotSave
         AddHandler Load, AddressOf Page_Load
     End Sub
 
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
+    End Sub
 End Class
 End Namespace

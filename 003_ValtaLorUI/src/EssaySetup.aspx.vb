@@ -6,6 +6,7 @@ Partial Public Class EssaySetup
     Inherits BasePageAdmin
 
     Protected WithEvents WsMoneys As WsButton
+    Protected WithEvents main As System.Web.UI.WebControls.Panel
 
     Private Sub PanelCheck(ByVal main As Boolean)
         ' The parameter main hides the control of the same name, so Me is needed to reach the

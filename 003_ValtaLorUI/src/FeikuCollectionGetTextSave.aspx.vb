@@ -13,9 +13,12 @@ Partial Class FeikuCollectionGetTextSave
 	Public ChapterArray As New ArrayList()
 	Public Gdt As New DataTable()
 	Public Sub New()
+		AddHandler Load, AddressOf Page_Load
 	End Sub
 	Shared Sub New()
 		Global.InfaceValtaLor.Startup()
+	End Sub
+	Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
 	End Sub
 End Class
 End Namespace

@@ -26,6 +26,13 @@ Partial Public Class Login
         AddHandler MyBase.Error, AddressOf Page_OnErr
     End Sub
 
+    ''' <summary>
+    ''' Hands the request to the error page, which reads the error from Server.GetLastError.
+    ''' </summary>
+    Protected Sub Page_OnErr(ByVal sender As Object, ByVal e As EventArgs)
+        Server.Transfer("~/Error500.aspx")
+    End Sub
+
     Shared Sub New()
         InfaceValtaLor.Startup()
     End Sub

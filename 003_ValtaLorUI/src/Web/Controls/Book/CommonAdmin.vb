@@ -479,6 +479,8 @@ End Sub
 Shared Sub New()
 InfaceValtaLor.Startup()
 End Sub
+Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
+End Sub
 End Class
 End Namespace
 Namespace Author
@@ -491,6 +493,8 @@ AddHandler Load, AddressOf Page_Load
 End Sub
 Shared Sub New()
 InfaceValtaLor.Startup()
+End Sub
+Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
 End Sub
 End Class
 End Namespace
@@ -510,6 +514,8 @@ End Sub
 Shared Sub New()
 InfaceValtaLor.Startup()
 End Sub
+Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
+End Sub
 End Class
 End Namespace
 Namespace Author
@@ -527,6 +533,8 @@ End Sub
 
 Shared Sub New()
 InfaceValtaLor.Startup()
+End Sub
+Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
 End Sub
 End Class
 End Namespace
@@ -812,6 +820,8 @@ End Sub
 Shared Sub New()
 InfaceValtaLor.Startup()
 End Sub
+Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
+End Sub
 End Class
 End Namespace
 Namespace Admin
@@ -942,6 +952,8 @@ AddHandler Load, AddressOf Page_Load
 End Sub
 Shared Sub New()
 InfaceValtaLor.Startup()
+End Sub
+Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
 End Sub
 End Class
 End Namespace
