@@ -679,7 +679,7 @@ namespace Zenleno.Mail
 				return false;
 			}
 
-			Command = "MAIL FROM:" + StripLineBreaks(this._From) + "<" + StripLineBreaks(this._FromAddr) + ">" + enter ;
+			Command = "MAIL FROM:<" + StripLineBreaks(this._FromAddr) + ">" + enter ;
 			if (!Dialog(Command,"发件人地址错误，或不能为空"))
 				return false;
 
