@@ -13,7 +13,7 @@ Public Class ServiceStartTests
         Public Sub Start()
             OnStart(Nothing)
         End Sub
-        Public Sub [Stop]()
+        Public Sub Halt()
             OnStop()
         End Sub
     End Class
@@ -24,7 +24,7 @@ Public Class ServiceStartTests
         Try
             Dim Service As New HostedService
             Service.Start()
-            Service.Stop()
+            Service.Halt()
         Finally
             Environment.CurrentDirectory = Before
         End Try
