@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BalancePayList
+Partial Public Class BalancePayList
     Inherits BasePageAdmin
 	Public PageInation As New Model.PageInation
 	Protected WithEvents WsSearch As WsButton

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BalanceTicketList
+Partial Public Class BalanceTicketList
     Inherits BasePageAdmin
 	Public PageInation As New Model.PageInationSort()
 	Protected WithEvents WsSearch As WsButton

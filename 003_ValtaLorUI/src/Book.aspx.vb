@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class Book
+Partial Public Class Book
     Inherits BasePageAdmin
 	''' <summary>
 	''' Starts at 0 on every request, because each request builds a new page instance.

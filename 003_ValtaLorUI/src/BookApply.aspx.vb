@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookApply
+Partial Public Class BookApply
     Inherits BasePageAdmin
 	Protected WithEvents WsEdit As WsButton
 	''' <summary>

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookApplyList
+Partial Public Class BookApplyList
     Inherits BasePageAdmin
 	Public PageInation As New Model.PageInation
 	Protected WithEvents WsSearch As WsButton

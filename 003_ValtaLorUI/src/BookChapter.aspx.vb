@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookChapter
+Partial Public Class BookChapter
     Inherits BasePageAdmin
 	Public Books As New Model.Ws_BookList()
 	Protected WithEvents WsEdit As WsButton

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookChapterList
+Partial Public Class BookChapterList
     Inherits BasePageAdmin
 	Public PageInation As New Model.PageInation()
 	Public Books As New Model.Ws_BookList()

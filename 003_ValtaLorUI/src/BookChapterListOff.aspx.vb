@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookChapterListOff
+Partial Public Class BookChapterListOff
     Inherits BasePageAdmin
 	Public PageInation As New Model.PageInation
 	''' <summary>

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookChapterListTemp
+Partial Public Class BookChapterListTemp
     Inherits BasePageAdmin
 	Public PageInation As New Model.PageInation()
 	Public Books As New Model.Ws_BookList()

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookClass
+Partial Public Class BookClass
     Inherits BasePageAdmin
 	Protected WithEvents edits As Panel
 	Protected WithEvents WsXml As WsButton

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookExecute
+Partial Public Class BookExecute
     Inherits BasePageAdmin
 	''' <summary>
 	''' Public and parameterless, because the page class generated from the markup derives from this

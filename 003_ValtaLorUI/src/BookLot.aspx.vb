@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookLot
+Partial Public Class BookLot
     Inherits BasePageAdmin
 	Protected WithEvents MakeType As Common.DropDownList
 	''' <summary>

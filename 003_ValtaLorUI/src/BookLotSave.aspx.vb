@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookLotSave
+Partial Public Class BookLotSave
     Inherits BasePageAdmin
 	''' <summary>
 	''' Keep this public and parameterless for the page class generated from the markup.

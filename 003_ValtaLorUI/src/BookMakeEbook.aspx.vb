@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookMakeEbook
+Partial Public Class BookMakeEbook
     Inherits BasePageAdmin
 	Public Sub New()
 	End Sub

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookMakeHtml
+Partial Public Class BookMakeHtml
     Inherits BasePageAdmin
 	''' <summary>
 	''' Explicit public parameterless constructor, which the page class generated from the markup

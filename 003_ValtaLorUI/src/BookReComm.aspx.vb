@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookReComm
+Partial Public Class BookReComm
     Inherits BasePageAdmin
 	Protected WithEvents WsSearchA As WsButton
 	Protected WithEvents SearchType As CheckBox

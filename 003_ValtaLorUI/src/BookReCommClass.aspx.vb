@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookReCommClass
+Partial Public Class BookReCommClass
     Inherits BasePageAdmin
 	''' <summary>
 	''' Control fields bind by name to the IDs in the markup; renaming any of them breaks that

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookSearchList
+Partial Public Class BookSearchList
     Inherits BasePageAdmin
 	''' <summary>
 	''' Public, so the markup can reach it; it gets a new instance with each request.

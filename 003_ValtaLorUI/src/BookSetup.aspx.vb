@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookSetup
+Partial Public Class BookSetup
     Inherits BasePageAdmin
 	''' <summary>
 	''' The main and vips panels bind to markup IDs, and WithEvents lets handlers use Handles

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookUpdateList
+Partial Public Class BookUpdateList
     Inherits BasePageAdmin
 	Protected WithEvents WsSearch As WsButton
 	Public PageInation As New Model.PageInation

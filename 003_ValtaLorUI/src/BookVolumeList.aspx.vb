@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookVolumeList
+Partial Public Class BookVolumeList
     Inherits BasePageAdmin
 	Protected WithEvents WsEdit As WsButton
 	Protected WithEvents WsEditID As HtmlControls.HtmlInputHidden

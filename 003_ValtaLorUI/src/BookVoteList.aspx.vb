@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookVoteList
+Partial Public Class BookVoteList
     Inherits BasePageAdmin
 	''' <summary>
 	''' Control fields must keep the IDs used in the markup to stay bound.

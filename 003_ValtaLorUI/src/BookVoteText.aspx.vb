@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class BookVoteText
+Partial Public Class BookVoteText
     Inherits BasePageAdmin
 	Protected WithEvents WsDel As WsButton
 	Protected WithEvents edits As Panel

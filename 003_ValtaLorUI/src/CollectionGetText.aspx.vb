@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class CollectionGetText
+Partial Public Class CollectionGetText
     Inherits BasePageAdmin
 	Protected WithEvents WsEdit As WsButton
 	Protected WithEvents WsRuleBook As WsButton

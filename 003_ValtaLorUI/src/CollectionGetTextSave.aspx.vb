@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class CollectionGetTextSave
+Partial Public Class CollectionGetTextSave
     Inherits BasePageAdmin
 	''' <summary>
 	''' These are instance fields, built fresh for each request, so nothing here carries over

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class CollectionOldBook
+Partial Public Class CollectionOldBook
     Inherits BasePageAdmin
 	Protected WithEvents WsDel As WsButton
 	Protected WithEvents WsSearch As WsButton

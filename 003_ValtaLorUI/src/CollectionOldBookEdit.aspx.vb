@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class CollectionOldBookEdit
+Partial Public Class CollectionOldBookEdit
     Inherits BasePageAdmin
 	''' <summary>
 	''' Protected WithEvents fields bind by name to controls of the same ID in the markup, so

@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class CollectionOldGetSave
+Partial Public Class CollectionOldGetSave
     Inherits BasePageAdmin
 	''' <summary>
 	''' Keep this public and parameterless: the page class built from the markup derives from this

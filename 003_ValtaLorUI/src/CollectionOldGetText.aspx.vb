@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class CollectionOldGetText
+Partial Public Class CollectionOldGetText
     Inherits BasePageAdmin
 	Protected WithEvents WsEdit As WsButton
 	''' <summary>

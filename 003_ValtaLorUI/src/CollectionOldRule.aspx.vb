@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class CollectionOldRule
+Partial Public Class CollectionOldRule
     Inherits BasePageAdmin
 	''' <summary>
 	''' WithEvents lets handlers attach to this control's events through Handles clauses.

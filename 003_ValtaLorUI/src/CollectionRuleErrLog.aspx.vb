@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class CollectionRuleErrLog
+Partial Public Class CollectionRuleErrLog
     Inherits BasePageAdmin
 	Protected WithEvents WsDel As WsButton
 	Protected WithEvents WsDelAll As WsButton

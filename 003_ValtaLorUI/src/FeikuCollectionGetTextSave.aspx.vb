@@ -3,7 +3,7 @@ Imports System.Web.UI.WebControls
 Imports ValtaLor.Common
 Imports ValtaLor.Provider
 Namespace Admin
-Partial Class FeikuCollectionGetTextSave
+Partial Public Class FeikuCollectionGetTextSave
     Inherits BasePageAdmin
 	''' <summary>
 	''' Instance fields, each starting empty on every request, like those on CollectionGetTextSave.

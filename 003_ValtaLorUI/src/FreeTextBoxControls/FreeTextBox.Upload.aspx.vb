@@ -15,7 +15,7 @@ Imports System.Drawing.Imaging
 
 Namespace Global.FreeTextBoxControls 
 
-Partial Class FreeTextBox_Upload
+Partial Public Class FreeTextBox_Upload
     Inherits System.Web.UI.Page
 
 #Region "Page_Load"

@@ -27,7 +27,7 @@ Public Class Error500
     End Sub
 
     Private Sub Page_load(ByVal sender As Object, ByVal e As EventArgs)
-        ErrUrl.Text = Request.Url.ToString()
+        ErrUrl.Text = Request.RawUrl
         Dim Ex As Exception = Server.GetLastError()
         If Not Ex Is Nothing Then
             ErrorMessage.Text = Ex.Message

@@ -1,0 +1,9 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="ValtaLor.UI.Admin.AdsTou, ValtaLorUI" %>
+<%@ Register TagPrefix="Ws" Namespace="ValtaLor.Common" Assembly="ValtaLor" %>
+<form id="form1" runat="server">
+<Ws:DropDownList ID="classlist" runat="server" />
+<Ws:WsButton ID="WsDel" runat="server" />
+<Ws:WsButton ID="WsMakeXml" runat="server" />
+<Ws:WsButton ID="WsEdit" runat="server" />
+<input type="hidden" id="WsEditID" runat="server" />
+</form>

@@ -1,0 +1,5 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="ValtaLor.UI.Author.UpLoadMutil, ValtaLorUI" %>
+<form id="form1" runat="server">
+<asp:Button ID="WsEdit" runat="server" />
+<input type="hidden" id="WsEditID" runat="server" />
+</form>

@@ -1,0 +1,7 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="ValtaLor.UI.Admin.BalancePayList, ValtaLorUI" %>
+<%@ Register TagPrefix="Ws" Namespace="ValtaLor.Common" Assembly="ValtaLor" %>
+<form id="form1" runat="server">
+<Ws:WsButton ID="WsSearch" runat="server" />
+<Ws:WsButton ID="WsChecked" runat="server" />
+<Ws:WsButton ID="WsCheckedRe" runat="server" />
+</form>

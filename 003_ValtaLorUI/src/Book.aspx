@@ -1,0 +1,4 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="ValtaLor.UI.Admin.Book, ValtaLorUI" %>
+<form id="form1" runat="server">
+<input type="hidden" id="WsEditID" runat="server" />
+</form>

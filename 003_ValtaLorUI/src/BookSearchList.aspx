@@ -1,0 +1,7 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="ValtaLor.UI.Admin.BookSearchList, ValtaLorUI" %>
+<%@ Register TagPrefix="Ws" Namespace="ValtaLor.Common" Assembly="ValtaLor" %>
+<form id="form1" runat="server">
+<Ws:WsButton ID="WsEdit" runat="server" />
+<Ws:WsButton ID="WsDel" runat="server" />
+<Ws:WsButton ID="WsSearch" runat="server" />
+</form>

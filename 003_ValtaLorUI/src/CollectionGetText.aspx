@@ -1,0 +1,6 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="ValtaLor.UI.Admin.CollectionGetText, ValtaLorUI" %>
+<%@ Register TagPrefix="Ws" Namespace="ValtaLor.Common" Assembly="ValtaLor" %>
+<form id="form1" runat="server">
+<Ws:WsButton ID="WsEdit" runat="server" />
+<Ws:WsButton ID="WsRuleBook" runat="server" />
+</form>

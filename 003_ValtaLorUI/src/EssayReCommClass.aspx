@@ -1,0 +1,9 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="ValtaLor.UI.Admin.EssayReCommClass, ValtaLorUI" %>
+<%@ Register TagPrefix="Ws" Namespace="ValtaLor.Common" Assembly="ValtaLor" %>
+<form id="form1" runat="server">
+<Ws:WsButton ID="WsUpdate" runat="server" />
+<Ws:WsButton ID="WsDel" runat="server" />
+<asp:Panel ID="edits" runat="server" />
+<Ws:WsButton ID="WsEdit" runat="server" />
+<input type="hidden" id="WsEditID" runat="server" />
+</form>

@@ -1,0 +1,8 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="ValtaLor.UI.Admin.PowerDataEssay, ValtaLorUI" %>
+<form id="form1" runat="server">
+<asp:Button ID="LtR" runat="server" />
+<asp:Button ID="LtRAll" runat="server" />
+<asp:Button ID="RtL" runat="server" />
+<asp:Button ID="RtLAll" runat="server" />
+<input type="hidden" id="WsEditID" runat="server" />
+</form>

@@ -1,0 +1,7 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="ValtaLor.UI.Admin.VoteListz, ValtaLorUI" %>
+<%@ Register TagPrefix="Ws" Namespace="ValtaLor.Common" Assembly="ValtaLor" %>
+<form id="form1" runat="server">
+<asp:Panel ID="lists" runat="server" />
+<Ws:WsButton ID="WsEdit" runat="server" />
+<input type="hidden" id="WsState" runat="server" />
+</form>

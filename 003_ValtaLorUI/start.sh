@@ -1,0 +1,22 @@
+#!/usr/bin/env bash
+# Starts the site: fastcgi-mono-server4 serving src/ with the built assemblies in src/bin, behind
+# nginx on 127.0.0.1:${SITE_PORT:-8080}
+# (fastcgi on that port + 1000). Stop it with: bash 003_ValtaLorUI/start.sh stop
+set -euo pipefail
+cd "$(dirname "$0")"
+port=${SITE_PORT:-8080}
+fastcgi=$((port + 1000))
+run=/tmp/valtalor-site
+if [ "${1:-}" = stop ]; then
+    [ -f $run/nginx.pid ] && kill "$(cat $run/nginx.pid)" || true
+    pkill -f "fastcgi-mono-server4 .*/socket=tcp:127.0.0.1:$fastcgi" || true
+    exit 0
+fi
+dotnet build -v q -nologo src >/dev/null
+mkdir -p $run
+sed -e "s#@PORT@#$port#" -e "s#@FASTCGI@#$fastcgi#" -e "s#@RUN@#$run#" -e "s#@ROOT@#$PWD/src#" nginx.conf > $run/nginx.conf
+MONO_IOMAP=all nohup fastcgi-mono-server4 /applications=/:"$PWD/src" /socket=tcp:127.0.0.1:$fastcgi \
+    >$run/fastcgi.log 2>&1 &
+for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/$fastcgi) 2>/dev/null && break; sleep 0.2; done
+nginx -c $run/nginx.conf
+echo "site on http://127.0.0.1:$port/"
