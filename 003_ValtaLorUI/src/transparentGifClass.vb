@@ -32,8 +32,16 @@ Partial Public Class transparentGifClass
         Dim Ms As New IO.MemoryStream
         Gif.Save(Ms, ImageFormat.Gif)
         Gif.Dispose()
+        ' Mono's GIF encoder drops the palette's alpha: a Graphic Control Extension after the global
+        ' colour table (whose size the screen descriptor's low bits give) marks entry 0 transparent,
+        ' which takes the GIF89a header.
+        Dim Bytes As Byte() = Ms.ToArray()
+        Dim At As Integer = 13 + 3 * (2 << (Bytes(10) And 7))
+        Bytes(4) = AscW("9")
         Response.ContentType = "image/gif"
-        Response.BinaryWrite(Ms.ToArray())
+        Response.OutputStream.Write(Bytes, 0, At)
+        Response.BinaryWrite(New Byte() {&H21, &HF9, 4, 1, 0, 0, 0, 0})
+        Response.OutputStream.Write(Bytes, At, Bytes.Length - At)
     End Sub
 
 End Class
