@@ -6,12 +6,18 @@ set -euo pipefail
 cd "$(dirname "$0")"
 port=${SITE_PORT:-8080}
 fastcgi=$((port + 1000))
-run=/tmp/valtalor-site
-if [ "${1:-}" = stop ]; then
-    [ -f $run/nginx.pid ] && kill "$(cat $run/nginx.pid)" || true
-    pkill -f "fastcgi-mono-server4 .*/socket=tcp:127.0.0.1:$fastcgi" || true
-    exit 0
+run=/tmp/valtalor-site-$port
+# A site already on this port stops first.
+if [ -f $run/nginx.pid ]; then
+    pid=$(cat $run/nginx.pid)
+    kill "$pid" 2>/dev/null || true
+    while kill -0 "$pid" 2>/dev/null; do sleep 0.1; done
+    rm -f $run/nginx.pid
 fi
+server="fastcgi-mono-server4.exe .*/socket=tcp:127.0.0.1:$fastcgi"
+pkill -f "$server" || true
+while pgrep -f "$server" >/dev/null; do sleep 0.1; done
+[ "${1:-}" = stop ] && exit 0
 dotnet build -v q -nologo src >/dev/null
 mkdir -p $run
 sed -e "s#@PORT@#$port#" -e "s#@FASTCGI@#$fastcgi#" -e "s#@RUN@#$run#" -e "s#@ROOT@#$PWD/src#" nginx.conf > $run/nginx.conf
