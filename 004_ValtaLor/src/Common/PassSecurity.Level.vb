@@ -41,8 +41,9 @@ Partial Public Class PassSecurity
     Protected Sub AddOnPropertyChangeAttribute()
         Dim Script As String = String.Format("PassSecurityLevel(this,'{0}','{1}',{2},{3},{4});", _
             Me.ClientID, mImagePath, MinPassLength, GoodPassLength, _SecurityLevels)
-        WatchedBox.Attributes("onpropertychange") = Script
-        WatchedBox.Attributes("oninput") = Script
+        Dim Box As System.Web.UI.WebControls.TextBox = WatchedBox
+        Box.Attributes("onpropertychange") = Script
+        Box.Attributes("oninput") = Script
     End Sub
     Protected Sub RenderAsImage(ByVal output As HtmlTextWriter)
         output.AddAttribute(HtmlTextWriterAttribute.Src, mImagePath & SecurityLevel & ".gif")
