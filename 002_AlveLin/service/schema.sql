@@ -1,6 +1,6 @@
--- The site database's tables and stored procedures that the service calls, written for
--- PostgreSQL. The SQL Server stand-in (stubs/SqlServer) calls each procedure as a function and
--- hands its result on as the call's row count. Columns come from 004's models.
+-- The site database's tables and stored procedures that the service and the site call, written
+-- for PostgreSQL. The SQL Server stand-in (stubs/SqlServer) calls each procedure as a function and
+-- hands on its rows, or its result as the call's row count. Columns come from 004's models.
 
 CREATE TABLE IF NOT EXISTS ws_booklist (
     id serial PRIMARY KEY,
@@ -45,6 +45,19 @@ CREATE TABLE IF NOT EXISTS ws_userbookbuy (
     booktexttitle varchar(100),
     booktextbuymoney integer NOT NULL,
     booktextbuytime timestamp NOT NULL DEFAULT now()
+);
+
+CREATE TABLE IF NOT EXISTS ws_essayattachments (
+    id bigserial PRIMARY KEY,
+    userid bigint NOT NULL,
+    essayid bigint NOT NULL,
+    filetemp boolean NOT NULL DEFAULT false,
+    filepath varchar(255),
+    filename varchar(100),
+    filetype varchar(20),
+    fileoldname varchar(255),
+    filesize integer NOT NULL DEFAULT 0,
+    filetime timestamp NOT NULL DEFAULT now()
 );
 
 CREATE OR REPLACE FUNCTION Ws_Web_BookList_ReportSum() RETURNS integer AS $$
@@ -94,3 +107,8 @@ BEGIN
     GET DIAGNOSTICS n = ROW_COUNT;
     RETURN n;
 END $$ LANGUAGE plpgsql;
+
+-- One essay's attachments, all their columns.
+CREATE OR REPLACE FUNCTION Ws_Web_EssayAttachments_SelectByChapterAll(ids bigint) RETURNS SETOF ws_essayattachments AS $$
+    SELECT * FROM ws_essayattachments WHERE essayid = ids ORDER BY id;
+$$ LANGUAGE sql;

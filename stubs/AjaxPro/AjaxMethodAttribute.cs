@@ -1,5 +1,5 @@
-// Stand-in for the AjaxPro library, which no registry here serves: the one member that the
-// site's code uses, the attribute that marks a page method as callable from the browser.
+// Stand-in for the AjaxPro library, which no registry here serves: the attribute that marks a page
+// method as callable from the browser (AjaxHandler.cs calls it).
 using System;
 
 namespace AjaxPro

@@ -1,9 +1,10 @@
 ''' <summary>
 ''' Stand-in for SQL Server, which can't be had here: a TDS listener on 127.0.0.1 that speaks
 ''' enough of the protocol for Mono's SqlClient (PRELOGIN answered with encryption not supported,
-''' LOGIN7, a stored procedure called by RPC or by SQL batch, DONE with the row count, an ERROR
-''' token when the database fails) and hands each call on to PostgreSQL. There the procedures are
-''' functions that return their row count. The login's user, password and database are PostgreSQL's.
+''' LOGIN7, a stored procedure called by RPC or by SQL batch, its rows as COLMETADATA and ROW
+''' tokens, DONE with the row count, an ERROR token when the database fails) and hands each call on
+''' to PostgreSQL. There the procedures are functions that return rows or their row count. The
+''' login's user, password and database are PostgreSQL's.
 ''' Usage: SqlServer.exe [PORT=14330] [PGHOST=127.0.0.1] [PGPORT=5432]
 ''' </summary>
 Public Module TdsServer
@@ -295,8 +296,9 @@ Public Class TdsSession
     End Function
 
     ''' <summary>
-    ''' Calls the procedure's function in PostgreSQL, values as parameters, and answers with its
-    ''' result as the row count; a failure answers with an ERROR token.
+    ''' Calls the procedure's function in PostgreSQL, values as parameters, and answers with the
+    ''' rows of a function that returns a set, else with its result as the row count; a failure
+    ''' answers with an ERROR token.
     ''' </summary>
     Private Function Execute(ByVal Procedure As ProcedureCall, ByVal DoneType As Byte) As Byte()
         Dim Name As String = Regex.Replace(Procedure.Name, "^(\[?dbo\]?\.)", "", RegexOptions.IgnoreCase).Trim("["c, "]"c)
@@ -310,14 +312,89 @@ Public Class TdsSession
                 Command.Parameters.AddWithValue("p" & i, Procedure.Values(i))
                 Args.Add(If(ArgName = "", "", ArgName & " => ") & "@p" & i)
             Next
-            Command.CommandText = "SELECT " & Name & "(" & String.Join(", ", Args) & ")"
-            Dim Rows As Object = Command.ExecuteScalar()
-            Dim Count As Long = If(TypeOf Rows Is Integer OrElse TypeOf Rows Is Long, CLng(Rows), 0)
-            If DoneType = &HFE Then Return Concat(New Byte() {&H79}, BitConverter.GetBytes(0), Done(DoneType, &H10, Count))
-            Return Done(DoneType, &H10, Count)
+            Dim Invocation As String = Name & "(" & String.Join(", ", Args) & ")"
+            Dim Count As Long = 0
+            Dim Result As Byte() = New Byte() {}
+            If ReturnsSet(Name) Then
+                Command.CommandText = "SELECT * FROM " & Invocation
+                Result = ResultSet(Command, Count)
+                ' Inside a procedure the rows end with DONEINPROC, more to come.
+                If DoneType = &HFE Then Result = Concat(Result, Done(&HFF, &H11, Count))
+            Else
+                Command.CommandText = "SELECT " & Invocation
+                Dim Rows As Object = Command.ExecuteScalar()
+                Count = If(TypeOf Rows Is Integer OrElse TypeOf Rows Is Long, CLng(Rows), 0)
+            End If
+            If DoneType = &HFE Then Return Concat(Result, New Byte() {&H79}, BitConverter.GetBytes(0), Done(DoneType, &H10, Count))
+            Return Concat(Result, Done(DoneType, &H10, Count))
         Catch ex As Npgsql.NpgsqlException
             Return Failure(DoneType, 50000, ex.Message)
         End Try
+    End Function
+
+    Private Function ReturnsSet(ByVal Name As String) As Boolean
+        Dim Command As New Npgsql.NpgsqlCommand("SELECT coalesce(bool_or(proretset), false) FROM pg_proc WHERE proname = lower(@name)", Pg)
+        Command.Parameters.AddWithValue("name", Name)
+        Return CBool(Command.ExecuteScalar())
+    End Function
+
+    ''' <summary>
+    ''' COLMETADATA with each column's type, then a ROW token a row; Count gets the number of rows.
+    ''' </summary>
+    Private Shared Function ResultSet(ByVal Command As Npgsql.NpgsqlCommand, ByRef Count As Long) As Byte()
+        Dim Data As New MemoryStream
+        Using Reader As Npgsql.NpgsqlDataReader = Command.ExecuteReader()
+            Dim Types(Reader.FieldCount - 1) As TypeCode
+            Dim Meta As Byte() = Concat(New Byte() {&H81}, UShortLE(Reader.FieldCount))
+            For i As Integer = 0 To Reader.FieldCount - 1
+                Types(i) = Type.GetTypeCode(Reader.GetFieldType(i))
+                ' User type, then the flags: nullable.
+                Meta = Concat(Meta, BitConverter.GetBytes(0), UShortLE(1), TypeInfo(Types(i)), VarChar(Reader.GetName(i), False))
+            Next
+            Data.Write(Meta, 0, Meta.Length)
+            While Reader.Read()
+                Data.WriteByte(&HD1)
+                For i As Integer = 0 To Reader.FieldCount - 1
+                    Dim Value As Byte() = ColumnValue(Types(i), Reader.GetValue(i))
+                    Data.Write(Value, 0, Value.Length)
+                Next
+                Count += 1
+            End While
+        End Using
+        Return Data.ToArray()
+    End Function
+
+    ''' <summary>
+    ''' INTN, BITN, NVARCHAR (with its collation) and DATETIMN, each able to hold NULL.
+    ''' </summary>
+    Private Shared Function TypeInfo(ByVal Code As TypeCode) As Byte()
+        Select Case Code
+            Case TypeCode.Int16 : Return New Byte() {&H26, 2}
+            Case TypeCode.Int32 : Return New Byte() {&H26, 4}
+            Case TypeCode.Int64 : Return New Byte() {&H26, 8}
+            Case TypeCode.Boolean : Return New Byte() {&H68, 1}
+            Case TypeCode.String : Return Concat(New Byte() {&HE7}, UShortLE(8000), New Byte() {9, 4, &HD0, 0, &H34})
+            Case TypeCode.DateTime : Return New Byte() {&H6F, 8}
+            Case Else : Throw New NotSupportedException("column type " & Code.ToString())
+        End Select
+    End Function
+
+    Private Shared Function ColumnValue(ByVal Code As TypeCode, ByVal Value As Object) As Byte()
+        If Value Is DBNull.Value Then Return If(Code = TypeCode.String, New Byte() {&HFF, &HFF}, New Byte() {0})
+        Select Case Code
+            Case TypeCode.Int16 : Return Concat(New Byte() {2}, BitConverter.GetBytes(CShort(Value)))
+            Case TypeCode.Int32 : Return Concat(New Byte() {4}, BitConverter.GetBytes(CInt(Value)))
+            Case TypeCode.Int64 : Return Concat(New Byte() {8}, BitConverter.GetBytes(CLng(Value)))
+            Case TypeCode.Boolean : Return New Byte() {1, If(CBool(Value), CByte(1), CByte(0))}
+            Case TypeCode.String
+                Dim Text As Byte() = Encoding.Unicode.GetBytes(CStr(Value))
+                Return Concat(UShortLE(Text.Length), Text)
+            Case Else
+                ' Days since 1900-01-01, then the time of day in 1/300 seconds.
+                Dim Time As Date = CDate(Value)
+                Return Concat(New Byte() {8}, BitConverter.GetBytes(CInt((Time.Date - New Date(1900, 1, 1)).TotalDays)), _
+                    BitConverter.GetBytes(CUInt(Math.Floor(Time.TimeOfDay.TotalMilliseconds * 3 / 10))))
+        End Select
     End Function
 
 #End Region

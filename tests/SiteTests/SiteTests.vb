@@ -1,5 +1,5 @@
 ''' <summary>
-''' W1-W6: the site's pages and handlers, reached over HTTP as its users reach them.
+''' W1-W6 and W9: the site's pages and handlers, reached over HTTP as its users reach them.
 ''' </summary>
 Public Class SiteTests
     Implements IClassFixture(Of Site)
@@ -82,6 +82,32 @@ Public Class SiteTests
         Assert.Equal(1, Gif(At + 3) And 1)
         Assert.Equal(0, Gif(At + 6))
         Assert.Equal(New Byte() {255, 255, 255}, Gif.Skip(13).Take(3).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub EssayAttachmentsAnswerTheBrowsersCall()
+        Dim Insert As New Diagnostics.ProcessStartInfo("psql", "-q -At -h 127.0.0.1 -U valtalor -d valtalor -c ""DELETE FROM ws_essayattachments WHERE essayid IN (91001, 91002); " & _
+            "INSERT INTO ws_essayattachments (userid, essayid, filepath, filename, fileoldname) VALUES " & _
+            "(5, 91001, 'UpLoad/', 'a1.jpg', '插图.jpg'), (5, 91002, 'UpLoad/', 'b.doc', 'b.doc'), (5, 91001, 'UpLoad/', 'a2.txt', NULL) RETURNING id""")
+        Insert.UseShellExecute = False
+        Insert.RedirectStandardOutput = True
+        Insert.EnvironmentVariables("PGPASSWORD") = "valtalor"
+        Dim Ids As String() = Diagnostics.Process.Start(Insert).StandardOutput.ReadToEnd().Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim Json As New Web.Script.Serialization.JavaScriptSerializer()
+        For Each Page As String In New String() {"Admin.Essay", "Admin.EssayRedact", "Author.EssayMeAdd"}
+            Dim Url As String = "ajaxpro/ValtaLor.UI." & Page & ",ValtaLorUI.ashx"
+            Dim Request As New HttpRequestMessage(HttpMethod.Post, Url) With {.Content = New StringContent("{""essayid"":91001}")}
+            Request.Headers.Add("X-AjaxPro-Method", "GetEssayAttachments")
+            Dim Response As HttpResponseMessage = Site.Client.SendAsync(Request).Result
+            Assert.Equal(Ids(0) & "|插图.jpg|UpLoad/a1.jpg" & vbLf & Ids(2) & "||UpLoad/a2.txt" & vbLf, Json.Deserialize(Of String)(Site.Text(Response)))
+
+            ' A public method that is not marked [AjaxMethod] is refused.
+            Request = New HttpRequestMessage(HttpMethod.Post, Url) With {.Content = New StringContent("{}")}
+            Request.Headers.Add("X-AjaxPro-Method", "ProcessRequest")
+            Response = Site.Client.SendAsync(Request).Result
+            Assert.Equal(Net.HttpStatusCode.BadRequest, Response.StatusCode)
+            Assert.Contains("error", Json.Deserialize(Of Dictionary(Of String, String))(Site.Text(Response)).Keys)
+        Next
     End Sub
 
 End Class
