@@ -345,18 +345,19 @@ Public Class TdsSession
         Dim Data As New MemoryStream
         Using Reader As Npgsql.NpgsqlDataReader = Command.ExecuteReader()
             Dim Types(Reader.FieldCount - 1) As TypeCode
-            Dim Meta As Byte() = Concat(New Byte() {&H81}, UShortLE(Reader.FieldCount))
+            Dim Part As Byte() = Concat(New Byte() {&H81}, UShortLE(Reader.FieldCount))
+            Data.Write(Part, 0, Part.Length)
             For i As Integer = 0 To Reader.FieldCount - 1
                 Types(i) = Type.GetTypeCode(Reader.GetFieldType(i))
                 ' User type, then the flags: nullable.
-                Meta = Concat(Meta, BitConverter.GetBytes(0), UShortLE(1), TypeInfo(Types(i)), VarChar(Reader.GetName(i), False))
+                Part = Concat(BitConverter.GetBytes(0), UShortLE(1), TypeInfo(Types(i)), VarChar(Reader.GetName(i), False))
+                Data.Write(Part, 0, Part.Length)
             Next
-            Data.Write(Meta, 0, Meta.Length)
             While Reader.Read()
                 Data.WriteByte(&HD1)
                 For i As Integer = 0 To Reader.FieldCount - 1
-                    Dim Value As Byte() = ColumnValue(Types(i), Reader.GetValue(i))
-                    Data.Write(Value, 0, Value.Length)
+                    Part = ColumnValue(Types(i), Reader.GetValue(i))
+                    Data.Write(Part, 0, Part.Length)
                 Next
                 Count += 1
             End While
