@@ -37,7 +37,7 @@ Public Class ServiceJobTests
     End Sub
 
     Private Sub Books()
-        ServiceProcess.Sql("TRUNCATE ws_booklist, ws_booklist_report; " & _
+        Database.Sql("TRUNCATE ws_booklist, ws_booklist_report; " & _
             "INSERT INTO ws_booklist (id, booktitle, bookmhits, bookzhits, bookdhits, bookmrecom, bookzrecom, bookdrecom, " & _
             "monthhitstime, weekdayhitstime, monthrecomtime, weekrecomtime) VALUES " & _
             "(1, 'old', 10, 7, 5, 4, 3, 2, now() - interval '40 days', now() - interval '8 days', now() - interval '40 days', now() - interval '8 days'), " & _
@@ -52,16 +52,16 @@ Public Class ServiceJobTests
         Assert.Contains("点击\推荐数据清理完毕!", Log)
         Assert.True(Log.IndexOf("报表数据保存完毕") < Log.IndexOf("清理点击开始"))
         Assert.Contains(Stopped, Log)
-        Assert.Equal("1|10|4" & vbLf & "2|3|6", ServiceProcess.Sql("SELECT bookid, bookmhits, bookmrecom FROM ws_booklist_report ORDER BY bookid"))
+        Assert.Equal("1|10|4" & vbLf & "2|3|6", Database.Sql("SELECT bookid, bookmhits, bookmrecom FROM ws_booklist_report ORDER BY bookid"))
         ' Day counts every day; week and month counts only where their period has turned over.
-        Assert.Equal("1|0|0|0|0|0|0" & vbLf & "2|3|2|0|6|5|0", ServiceProcess.Sql( _
+        Assert.Equal("1|0|0|0|0|0|0" & vbLf & "2|3|2|0|6|5|0", Database.Sql( _
             "SELECT id, bookmhits, bookzhits, bookdhits, bookmrecom, bookzrecom, bookdrecom FROM ws_booklist ORDER BY id"))
 
         Books()
         Log = ServiceProcess.Run(ServiceFolder.Create(IndexMake:=False, ClearHitsTime:=3, SaveReport:=False), "@2026-12-02 03:00:50", "清理点击结束")
         Assert.DoesNotContain("报表", Log)
         Assert.Contains("点击\推荐数据清理完毕!", Log)
-        Assert.Equal("0", ServiceProcess.Sql("SELECT count(*) FROM ws_booklist_report"))
+        Assert.Equal("0", Database.Sql("SELECT count(*) FROM ws_booklist_report"))
     End Sub
 
     <Fact>
@@ -70,12 +70,12 @@ Public Class ServiceJobTests
         Dim Log As String = ServiceProcess.Run(ServiceFolder.Create(IndexMake:=False, ClearHitsTime:=3), "@2026-12-02 03:02:00", "启动")
         Threading.Thread.Sleep(3000)
         Assert.DoesNotContain("清理", Log)
-        Assert.Equal("5", ServiceProcess.Sql("SELECT bookdhits FROM ws_booklist WHERE id = 1"))
+        Assert.Equal("5", Database.Sql("SELECT bookdhits FROM ws_booklist WHERE id = 1"))
     End Sub
 
     <Fact>
     Public Sub MonthlyTicketsGoByLastMonthsBuysTierByTier()
-        ServiceProcess.Sql("TRUNCATE ws_userticket, ws_userbookbuy; " & _
+        Database.Sql("TRUNCATE ws_userticket, ws_userbookbuy; " & _
             "INSERT INTO ws_userticket (uid, ticketnum) VALUES (1, 7), (4, 2); " & _
             "INSERT INTO ws_userbookbuy (userid, booktextbuymoney, booktextbuytime) VALUES " & _
             "(1, 300, date_trunc('month', now()) - interval '3 days'), (1, 200, date_trunc('month', now()) - interval '20 days'), " & _
@@ -83,7 +83,7 @@ Public Class ServiceJobTests
             "(4, 100, date_trunc('month', now()) - interval '3 days'), (5, 5000, date_trunc('month', now()) - interval '40 days')")
         Dim Log As String = ServiceProcess.Run(ServiceFolder.Create(IndexMake:=False, VipTicket:=True, VipTicketTime:=5), _
             "@2026-12-01 05:00:50", "月票刷新结束")
-        Assert.Equal("1|1" & vbLf & "2|2" & vbLf & "3|3" & vbLf & "4|0", ServiceProcess.Sql("SELECT uid, ticketnum FROM ws_userticket ORDER BY uid"))
+        Assert.Equal("1|1" & vbLf & "2|2" & vbLf & "3|3" & vbLf & "4|0", Database.Sql("SELECT uid, ticketnum FROM ws_userticket ORDER BY uid"))
         Assert.Contains("月票清空完毕!", Log)
         Assert.Contains("基本月票数量添加成功!", Log)
         Assert.Contains("消费:3000奖励月票数量添加成功!", Log)

@@ -9,11 +9,7 @@ Public NotInheritable Class Site
     Public ReadOnly Client As New HttpClient(New HttpClientHandler() With {.AllowAutoRedirect = False, .UseCookies = False})
 
     Public Sub New()
-        Dim Folder As String = AppDomain.CurrentDomain.BaseDirectory
-        While Not File.Exists(Path.Combine(Folder, "ValtaLor.slnx"))
-            Folder = Path.GetDirectoryName(Folder.TrimEnd("/"c))
-        End While
-        Root = Path.Combine(Folder, "003_ValtaLorUI", "src")
+        Root = Path.Combine(Database.Root, "003_ValtaLorUI", "src")
         Script("")
         Client.BaseAddress = New Uri("http://127.0.0.1:" & Port & "/")
         Client.Timeout = TimeSpan.FromMinutes(5)

@@ -86,13 +86,9 @@ Public Class SiteTests
 
     <Fact>
     Public Sub EssayAttachmentsAnswerTheBrowsersCall()
-        Dim Insert As New Diagnostics.ProcessStartInfo("psql", "-q -At -h 127.0.0.1 -U valtalor -d valtalor -c ""DELETE FROM ws_essayattachments WHERE essayid IN (91001, 91002); " & _
+        Dim Ids As String() = Database.Sql("DELETE FROM ws_essayattachments WHERE essayid IN (91001, 91002); " & _
             "INSERT INTO ws_essayattachments (userid, essayid, filepath, filename, fileoldname) VALUES " & _
-            "(5, 91001, 'UpLoad/', 'a1.jpg', '插图.jpg'), (5, 91002, 'UpLoad/', 'b.doc', 'b.doc'), (5, 91001, 'UpLoad/', 'a2.txt', NULL) RETURNING id""")
-        Insert.UseShellExecute = False
-        Insert.RedirectStandardOutput = True
-        Insert.EnvironmentVariables("PGPASSWORD") = "valtalor"
-        Dim Ids As String() = Diagnostics.Process.Start(Insert).StandardOutput.ReadToEnd().Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+            "(5, 91001, 'UpLoad/', 'a1.jpg', '插图.jpg'), (5, 91002, 'UpLoad/', 'b.doc', 'b.doc'), (5, 91001, 'UpLoad/', 'a2.txt', NULL) RETURNING id").Split(ControlChars.Lf)
         Dim Json As New Web.Script.Serialization.JavaScriptSerializer()
         For Each Page As String In New String() {"Admin.Essay", "Admin.EssayRedact", "Author.EssayMeAdd"}
             Dim Url As String = "ajaxpro/ValtaLor.UI." & Page & ",ValtaLorUI.ashx"
