@@ -27,6 +27,7 @@ Public Class ValtaLorServices07
     Dim RunClear As Boolean = False
     Dim RunTicket As Boolean = False
     Dim RunMake As Date
+    Dim LogLock As New Object
 #Region " 组件设计器生成的代码 "
 
     Public Sub New()
@@ -130,13 +131,15 @@ Public Class ValtaLorServices07
     ''' OpenOrCreate followed by a seek to the end appends to Log.txt.
     ''' </summary>
     Private Sub WriteLog(ByVal Str As String)
-        Dim fs As New FileStream(Info.SoftPath & "\Log.txt", FileMode.OpenOrCreate, FileAccess.Write)
-        Dim sw As New StreamWriter(fs)
-        sw.BaseStream.Seek(0, SeekOrigin.End)
-        sw.WriteLine(System.DateTime.Now.ToString() & ":" & Str)
-        sw.Flush()
-        sw.Close()
-        fs.Close()
+        SyncLock LogLock
+            Dim fs As New FileStream(Info.SoftPath & "\Log.txt", FileMode.OpenOrCreate, FileAccess.Write)
+            Dim sw As New StreamWriter(fs)
+            sw.BaseStream.Seek(0, SeekOrigin.End)
+            sw.WriteLine(System.DateTime.Now.ToString() & ":" & Str)
+            sw.Flush()
+            sw.Close()
+            fs.Close()
+        End SyncLock
     End Sub
 
     Private Sub IndexTimer_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles IndexTimer.Elapsed
@@ -150,7 +153,7 @@ Public Class ValtaLorServices07
             Url = InfoSys.HomeUrl & "/index.aspx"
         End If
         Dim request As WebRequest
-        Dim response As WebResponse
+        Dim response As WebResponse = Nothing
         Try
             request = WebRequest.Create(Url)
             response = request.GetResponse()
@@ -164,6 +167,8 @@ Public Class ValtaLorServices07
             Str = Nothing
         Catch ex As Exception
             WriteLog("生成首页静态错误:" & ex.Message.ToString)
+        Finally
+            If Not response Is Nothing Then response.Close()
         End Try
         WriteLog("-------------生成首页静态文件结束-------------")
         IndexTimer.Enabled = True
@@ -172,21 +177,24 @@ Public Class ValtaLorServices07
     ''' <summary>
     ''' Runs every second; only in minutes 0 and 1 of the ClearHitsTime hour. RunClear latches so
     ''' the job runs once per window and re-arms once the clock leaves it. The report is saved
-    ''' before the clear so it still sees the month's hits.
+    ''' before the clear so it still sees the month's hits; if saving it fails, nothing is cleared.
     ''' </summary>
     Private Sub Timer2_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles ClearHitsTime.Elapsed
         If Now.Hour = Info.ClearHitsTime And Now.Minute <= 1 Then
             If RunClear = True Then
                 RunClear = False
+                Dim Saved As Boolean = True
                 If Info.SaveReport = True Then
                     WriteLog("--------书籍统计数据报表保存开始--------")
-                    RunSql("Ws_Web_BookList_ReportSum", "书籍月点击\推荐报表数据保存完毕!")
+                    Saved = RunSql("Ws_Web_BookList_ReportSum", "书籍月点击\推荐报表数据保存完毕!")
                     WriteLog("--------书籍统计数据报表保存结束--------")
                     WriteLog(vbLf)
                 End If
-                WriteLog("-------------清理点击开始-------------")
-                RunSql("Ws_Web_BookList_ClearHitsAndRecom", "点击\推荐数据清理完毕!")
-                WriteLog("-------------清理点击结束-------------")
+                If Saved Then
+                    WriteLog("-------------清理点击开始-------------")
+                    RunSql("Ws_Web_BookList_ClearHitsAndRecom", "点击\推荐数据清理完毕!")
+                    WriteLog("-------------清理点击结束-------------")
+                End If
             End If
         Else
             RunClear = True
@@ -237,11 +245,12 @@ Public Class ValtaLorServices07
     End Sub
 
     ''' <summary>
-    ''' On failure the error is logged and the function returns Nothing.
+    ''' On failure the error is logged and the function returns a new object of the type, with its
+    ''' defaults.
     ''' </summary>
     Public Function Deserialize(ByVal Types As Type, ByVal Path As String) As Object
+        Dim xmlFs As FileStream = Nothing
         Try
-            Dim xmlFs As FileStream = Nothing
             Dim soap As Object = String.Empty
             xmlFs = New FileStream(Path, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
             Dim xms As XmlSerializer = New XmlSerializer(Types)
@@ -251,14 +260,17 @@ Public Class ValtaLorServices07
             Return soap
         Catch e As Exception
             WriteLog(e.Message.ToString())
+            Return Activator.CreateInstance(Types)
+        Finally
+            If Not xmlFs Is Nothing Then xmlFs.Close()
         End Try
     End Function
 
     ''' <summary>
     ''' SqlClass True uses Windows authentication; otherwise the configured user name and password
-    ''' are used. Errors are logged, not thrown.
+    ''' are used. Errors are logged, not thrown; returns whether the call succeeded.
     ''' </summary>
-    Private Sub RunSql(ByVal str As String, ByVal megs As String)
+    Private Function RunSql(ByVal str As String, ByVal megs As String) As Boolean
         If Info.SqlClass = True Then
             SqlConn = (String.Format(SqlConns, Info.SqlHost, Info.SqlDataBase))
         Else
@@ -271,13 +283,15 @@ Public Class ValtaLorServices07
         Try
             sqlcmd.Connection.Open()
             sqlcmd.ExecuteNonQuery()
-            sqlcmd.Connection.Close()
             WriteLog(megs)
+            RunSql = True
         Catch ex As Exception
             WriteLog(ex.Message.ToString())
+        Finally
+            sqlcmd.Connection.Close()
         End Try
         sqlcmd.Dispose()
-    End Sub
+    End Function
 
     ''' <summary>
     ''' Returns the row count from ExecuteNonQuery, or 0 if the call fails.
@@ -296,10 +310,11 @@ Public Class ValtaLorServices07
         Try
             sqlcmd.Connection.Open()
             chenck = sqlcmd.ExecuteNonQuery()
-            sqlcmd.Connection.Close()
             WriteLog(megs)
         Catch ex As Exception
             WriteLog(ex.Message.ToString())
+        Finally
+            sqlcmd.Connection.Close()
         End Try
         sqlcmd.Dispose()
         Return (chenck)

@@ -62,6 +62,18 @@ Public Class ServiceJobTests
         Assert.DoesNotContain("报表", Log)
         Assert.Contains("点击\推荐数据清理完毕!", Log)
         Assert.Equal("0", Database.Sql("SELECT count(*) FROM ws_booklist_report"))
+
+        ' A report that can't be saved leaves every count as it was.
+        Books()
+        Database.Sql("ALTER TABLE ws_booklist_report RENAME TO ws_booklist_report_away")
+        Try
+            Log = ServiceProcess.Run(ServiceFolder.Create(IndexMake:=False, ClearHitsTime:=3), "@2026-12-02 03:00:50", "报表保存结束")
+        Finally
+            Database.Sql("ALTER TABLE ws_booklist_report_away RENAME TO ws_booklist_report")
+        End Try
+        Assert.DoesNotContain("保存完毕", Log)
+        Assert.DoesNotContain("清理", Log)
+        Assert.Equal("1|10|7|5", Database.Sql("SELECT id, bookmhits, bookzhits, bookdhits FROM ws_booklist WHERE id = 1"))
     End Sub
 
     <Fact>
@@ -94,12 +106,12 @@ Public Class ServiceJobTests
     <Fact>
     Public Sub DatabaseDownIsLoggedAndTheServiceKeepsRunning()
         Dim Log As String = ServiceProcess.Run(ServiceFolder.Create(IndexMake:=False, ClearHitsTime:=3, SqlHost:="127.0.0.1,1"), _
-            "@2026-12-02 03:00:50", "清理点击结束")
-        Assert.DoesNotContain("清理完毕", Log)
+            "@2026-12-02 03:00:50", "报表保存结束")
+        Assert.DoesNotContain("清理", Log)
         Assert.DoesNotContain("保存完毕", Log)
-        ' The line after the clear's start line is the connection's error.
+        ' The line after the report's start line is the connection's error.
         Dim Lines As String() = Log.Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-        Dim Failed As String = Lines(Array.FindIndex(Lines, Function(Line) Line.Contains("清理点击开始")) + 1)
+        Dim Failed As String = Lines(Array.FindIndex(Lines, Function(Line) Line.Contains("报表保存开始")) + 1)
         Assert.DoesNotContain("---", Failed)
         Assert.DoesNotContain("完毕", Failed)
         Assert.Contains(Stopped, Log)

@@ -6,13 +6,19 @@ Namespace Model
     Public Class Ws_AdminLoginLog
         Public Sub New()
         End Sub
-        Public WriteOnly Property id() As Long
+        Public Property id() As Long
+            Get
+                Return _id
+            End Get
             Set(ByVal Value As Long)
                 _id = Value
             End Set
         End Property
         Private _id As Long
-        Public WriteOnly Property username() As String
+        Public Property username() As String
+            Get
+                Return _username
+            End Get
             Set(ByVal Value As String)
                 _username = Value
             End Set
@@ -21,13 +27,19 @@ Namespace Model
         ''' <summary>
         ''' The value is stored as given.
         ''' </summary>
-        Public WriteOnly Property password() As String
+        Public Property password() As String
+            Get
+                Return _password
+            End Get
             Set(ByVal Value As String)
                 _password = Value
             End Set
         End Property
         Private _password As String
-        Public WriteOnly Property ip() As String
+        Public Property ip() As String
+            Get
+                Return _ip
+            End Get
             Set(ByVal Value As String)
                 _ip = Value
             End Set
@@ -36,7 +48,10 @@ Namespace Model
         ''' <summary>
         ''' logintime stays at Date.MinValue until set.
         ''' </summary>
-        Public WriteOnly Property logintime() As Date
+        Public Property logintime() As Date
+            Get
+                Return _logintime
+            End Get
             Set(ByVal Value As Date)
                 _logintime = Value
             End Set
@@ -45,7 +60,10 @@ Namespace Model
         ''' <summary>
         ''' ispass is False until set, so an unset record equals a failed attempt.
         ''' </summary>
-        Public WriteOnly Property ispass() As Boolean
+        Public Property ispass() As Boolean
+            Get
+                Return _ispass
+            End Get
             Set(ByVal Value As Boolean)
                 _ispass = Value
             End Set

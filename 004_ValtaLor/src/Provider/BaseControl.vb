@@ -12,7 +12,7 @@ Namespace Provider
         ''' <summary>
         ''' Private, so derived controls can read elapsed time only through ProcessTime.
         ''' </summary>
-        Private StartTick As Single = Environment.TickCount
+        Private StartTick As Long = Environment.TickCount
         Protected Friend InfoSys As New SysInfo
         Protected Friend InfoUser As New UserInfo
         Protected Friend InfoBook As New BookInfo
@@ -43,7 +43,7 @@ Namespace Provider
         Protected ReadOnly Property ProcessTime() As Single
             Get
                 '输出数据库查询和脚本执行时间
-                Return ((Environment.TickCount - StartTick) / 1000)
+                Return (((Environment.TickCount - StartTick) And &HFFFFFFFFL) / 1000)
             End Get
         End Property
     End Class

@@ -8,7 +8,7 @@ Namespace Provider
     ''' </summary>
     Public Class BasePageAdmin
         Inherits Page
-        Protected Friend StartTick As Single = Environment.TickCount
+        Protected Friend StartTick As Long = Environment.TickCount
         Protected Friend InfoSys As New SysInfo
         Protected Friend InfoUser As New UserInfo
         Protected Friend InfoBook As New BookInfo
@@ -38,7 +38,7 @@ Namespace Provider
         ''' </summary>
         Protected ReadOnly Property ProcessTimes() As Double
             Get
-                Return ((Environment.TickCount - StartTick) / 1000)
+                Return (((Environment.TickCount - StartTick) And &HFFFFFFFFL) / 1000)
             End Get
         End Property
 

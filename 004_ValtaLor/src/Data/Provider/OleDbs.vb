@@ -4,11 +4,10 @@ Imports System.Data.OleDb
 Namespace Data.Provider
     Public NotInheritable Class OleDbs
         ''' <summary>
-        ''' Conn and Cmd are Shared, so every constructor call replaces them for all instances in
-        ''' the process.
+        ''' Each instance has its own Conn and Cmd.
         ''' </summary>
-        Private Shared Conn As OleDbConnection
-        Private Shared Cmd As OleDbCommand
+        Private Conn As OleDbConnection
+        Private Cmd As OleDbCommand
 
         Public Enum ConnClose
             No = 0

@@ -4,11 +4,10 @@ Imports System.Data.OracleClient
 Namespace Data.Provider
     Public NotInheritable Class Oracles
         ''' <summary>
-        ''' Conn and Cmd are Shared, so every constructor call replaces them for all instances in
-        ''' the process.
+        ''' Each instance has its own Conn and Cmd.
         ''' </summary>
-        Private Shared Conn As OracleConnection
-        Private Shared Cmd As OracleCommand
+        Private Conn As OracleConnection
+        Private Cmd As OracleCommand
 
         Public Enum ConnClose
             No = 0
