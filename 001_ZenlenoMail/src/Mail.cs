@@ -36,7 +36,7 @@ namespace Zenleno.Mail
 	public enum EmailPriority  
 	{
 		/// <summary>
-		/// Values follow the X-Priority scale, but the headers receive the member name.
+		/// Values follow the X-Priority scale, which X-Priority receives as a number.
 		/// </summary>
 		Height=1,
 		Normal =3,
@@ -109,9 +109,9 @@ namespace Zenleno.Mail
 		/// </summary>
 		private System.Net.Sockets.TcpClient tc;
 		/// <summary>
-		/// 数据流
+		/// 数据流, encrypted after STARTTLS
 		/// </summary>
-		private System.Net.Sockets.NetworkStream ns;
+		private System.IO.Stream ns;
 		/// <summary>
 		/// 邮件发送服务器的字符集
 		/// </summary>
@@ -396,14 +396,15 @@ namespace Zenleno.Mail
 		/// </summary>
 		private string Base64Encode(string estr)
 		{
-			// Encoding.Default is the system ANSI code page, so the result depends on the machine.
-			byte[] bytedata = System.Text.Encoding.Default.GetBytes(estr);
+			// The text is encoded in the charset that the headers declare.
+			byte[] bytedata = System.Text.Encoding.GetEncoding(_CharSet == "" ? "iso-8859-1" : _CharSet).GetBytes(estr);
 			return System.Convert.ToBase64String(bytedata);
 		}
 
 		private string Base64Encode(byte[] ebyte)
 		{
-			return System.Convert.ToBase64String(ebyte);
+			// Lines of 76 characters keep within SMTP's line limit.
+			return System.Convert.ToBase64String(ebyte, Base64FormattingOptions.InsertLineBreaks);
 		}
 
 		/// <summary>
@@ -523,9 +524,11 @@ namespace Zenleno.Mail
 				return "false";
 			}
 
+			// Zero bytes: the server has closed the connection.
 			if (StreamSize == 0)
 			{
-				return returnvalue;
+				_ErrorMessage = "网络连接错误";
+				return "false";
 			}
 			// StreamSize counts bytes, and the cut is made on the decoded text. One Read returns
 			// whatever has arrived, up to 1024 bytes.
@@ -643,12 +646,29 @@ namespace Zenleno.Mail
 				return false;
 			}
 
-			// Order is HELO, AUTH LOGIN (334), account (334), password (235). Each reply must be
-			// in RightCodeHT or the chain stops.
+			// Order is HELO, STARTTLS (220), HELO, AUTH LOGIN (334), account (334), password (235).
+			// Each reply must be in RightCodeHT or the chain stops.
 			if (_ESMTP_AuthMode == EmailAuthMode.User_LOGIN)
 				{
 				//采用验证模式
 				
+					// The account and password go only over TLS: STARTTLS, then HELO again on the
+					// encrypted stream.
+					string[] Command0 = { "HELO " + _MailServer + enter, "STARTTLS" + enter };
+					if (!Dialog(Command0, ErrCodeHT["538"].ToString()))
+						return false;
+					System.Net.Security.SslStream ssl = new System.Net.Security.SslStream(ns);
+					try
+					{
+						ssl.AuthenticateAsClient(_MailServer);
+					}
+					catch (Exception err)
+					{
+						_ErrorMessage = err.ToString();
+						return false;
+					}
+					ns = ssl;
+
 					string[]  Command1 = 
 						{
 							"HELO " + _MailServer + enter,
@@ -734,13 +754,14 @@ namespace Zenleno.Mail
 			else
 				Command += "Subject:=?" + _CharSet.ToUpper()+ "?B?" + Base64Encode(this._Subject) + "?=" + enter ;
 
-			// An enum appends its name, so Normal becomes "X-Priority:Normal", not 3.
-			Command += "X-Priority:" + this._Priority + enter ; 
+			// X-Priority takes the number (Normal is 3); the other two take the word.
+			Command += "X-Priority:" + (int)this._Priority + enter ; 
 			//微软专用邮件优先级
 
-			Command += "X-MSMail-Priority:" + this._Priority + enter ; 
+			string priority = this._Priority == EmailPriority.Height ? "High" : this._Priority.ToString();
+			Command += "X-MSMail-Priority:" + priority + enter ; 
 
-			Command += "Importance:" + this._Priority + enter ;
+			Command += "Importance:" + priority + enter ;
 			Command += "X-Mailer: galleriaMail V1.0" + enter ;
 			Command += "MIME-Version: 1.0" + enter ;
 
@@ -774,7 +795,7 @@ namespace Zenleno.Mail
 			// The blank line ends the part headers; everything after it is body.
 			Command += enter + enter ;
 
-			Command += Base64Encode(this._Body) + enter;
+			Command += Base64Encode(System.Text.Encoding.GetEncoding(_CharSet == "" ? "iso-8859-1" : _CharSet).GetBytes(this._Body)) + enter;
 			//发送附件
 			if (this._filename.Count > 0)
 			{
@@ -849,7 +870,11 @@ namespace Zenleno.Mail
 				this._ErrorMessage = "必须指定SMTP服务器";	
 				return false;
 			}
-				return SendEmail();
+			bool sent = SendEmail();
+			// Closes the connection that a failed step left open.
+			if (tc != null)
+				tc.Close();
+			return sent;
 		}
 	}
 }

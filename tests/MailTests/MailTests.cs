@@ -9,7 +9,8 @@ using Xunit;
 using Zenleno.Mail;
 
 /// <summary>
-/// Starts the tests' aiosmtpd server (smtp_server.py) on a free port of 127.0.0.1.
+/// Starts the tests' aiosmtpd server (smtp_server.py) on a free port of 127.0.0.1, and trusts the
+/// certificate that it makes for this process's TLS connections (but with "notls").
 /// </summary>
 public sealed class SmtpServer : IDisposable
 {
@@ -17,7 +18,11 @@ public sealed class SmtpServer : IDisposable
 	public readonly string Folder = Path.Combine(Path.GetTempPath(), "smtp-" + Guid.NewGuid().ToString("N"));
 	private readonly Process server;
 
-	public SmtpServer()
+	public SmtpServer() : this("")
+	{
+	}
+
+	internal SmtpServer(string options)
 	{
 		Directory.CreateDirectory(Folder);
 		TcpListener free = new TcpListener(IPAddress.Loopback, 0);
@@ -25,12 +30,21 @@ public sealed class SmtpServer : IDisposable
 		Port = ((IPEndPoint)free.LocalEndpoint).Port;
 		free.Stop();
 		ProcessStartInfo start = new ProcessStartInfo("/usr/bin/python3",
-			"smtp_server.py " + Port + " " + Folder);
+			"smtp_server.py " + Port + " " + Folder + " " + options);
 		start.UseShellExecute = false;
 		start.RedirectStandardOutput = true;
 		start.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory;
 		server = Process.Start(start);
 		Assert.Equal("ready", server.StandardOutput.ReadLine());
+		if (options == "")
+		{
+			// Mono reads the current user's trusted roots under XDG_CONFIG_HOME, each named after
+			// its subject's hash.
+			Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Folder);
+			string trust = Path.Combine(Folder, ".mono", "new-certs", "Trust");
+			Directory.CreateDirectory(trust);
+			File.Copy(Path.Combine(Folder, "cert.pem"), Path.Combine(trust, File.ReadAllText(Path.Combine(Folder, "hash")).Trim() + ".0"));
+		}
 	}
 
 	public string[] Messages()
@@ -56,7 +70,7 @@ public class MailTests : IClassFixture<SmtpServer>
 	private SmtpMail Mail(string to)
 	{
 		SmtpMail mail = new SmtpMail();
-		mail.MailServer = "127.0.0.1";
+		mail.MailServer = "localhost";
 		mail.MailPort = server.Port;
 		mail.From = "Sender";
 		mail.FromAddr = "sender@localhost";
@@ -83,7 +97,7 @@ public class MailTests : IClassFixture<SmtpServer>
 		mail.AddRecipient("bcc@localhost", SendMode.Blind_Copy);
 		mail.Subject = "Report";
 		mail.BodyFormat = EmailBodyFormat.HTML;
-		mail.Body = "<p>Monthly report</p>";
+		mail.Body = "<p>Monthly report 月报</p>";
 		mail.Priority = EmailPriority.Height;
 		// A Windows-style path, as the component's users give it; MONO_IOMAP maps it here.
 		mail.AddAttachment(Path.Combine(folder, "report.bin").Replace('/', '\\'));
@@ -96,9 +110,10 @@ public class MailTests : IClassFixture<SmtpServer>
 		Assert.Contains("CC:cc@localhost<cc@localhost>,", message);
 		Assert.DoesNotContain("bcc@localhost", message.Substring(message.IndexOf("\"data\"")));
 		Assert.Contains("Subject:=?GB2312?B?" + Base64("Report") + "?=", message);
-		Assert.Contains("X-Priority:Height", message);
+		Assert.Contains("X-Priority:1", message);
 		Assert.Contains("Content-Type: text/html;", message);
-		Assert.Contains(Base64("<p>Monthly report</p>"), message);
+		// The body in the charset that its header declares.
+		Assert.Contains(Convert.ToBase64String(Encoding.GetEncoding("GB2312").GetBytes("<p>Monthly report 月报</p>")), message);
 		Assert.Contains("filename=\\\"report.bin\\\"", message);
 		Assert.Contains(Convert.ToBase64String(new byte[] { 0, 1, 2, 250, 251 }), message);
 	}
@@ -130,5 +145,25 @@ public class MailTests : IClassFixture<SmtpServer>
 		Assert.False(mail.Send());
 		Assert.StartsWith("550要求的邮件操作未完成", mail.ErrorMessage);
 		Assert.EndsWith("收件人地址有误", mail.ErrorMessage);
+
+		// Without STARTTLS the account and password are not sent.
+		using (SmtpServer plain = new SmtpServer("notls"))
+		{
+			mail = Mail("to@localhost");
+			mail.MailPort = plain.Port;
+			Assert.False(mail.Send());
+			Assert.StartsWith("454", mail.ErrorMessage);
+			Assert.EndsWith("当前请求的认证机制需要加密", mail.ErrorMessage);
+		}
+
+		// A server that closes the connection at once.
+		TcpListener closing = new TcpListener(IPAddress.Loopback, 0);
+		closing.Start();
+		closing.BeginAcceptTcpClient(accepted => closing.EndAcceptTcpClient(accepted).Close(), null);
+		mail = Mail("to@localhost");
+		mail.MailPort = ((IPEndPoint)closing.LocalEndpoint).Port;
+		Assert.False(mail.Send());
+		Assert.Equal("网络连接失败", mail.ErrorMessage);
+		closing.Stop();
 	}
 }

@@ -1,7 +1,8 @@
-# The mail tests' SMTP server: Debian's aiosmtpd on 127.0.0.1 with AUTH LOGIN for one account
+# The mail tests' SMTP server: Debian's aiosmtpd on 127.0.0.1 with STARTTLS (a certificate for
+# localhost made with openssl into OUTDIR/cert.pem) and AUTH LOGIN over it for one account
 # (mailer / secret). It refuses recipients at nobody@ and saves each message as N.json in OUTDIR.
-# Usage: smtp_server.py PORT OUTDIR
-import json, os, sys, threading
+# Usage: smtp_server.py PORT OUTDIR [notls]
+import json, os, ssl, subprocess, sys, threading
 from aiosmtpd.controller import Controller
 from aiosmtpd.smtp import AuthResult, LoginPassword
 
@@ -35,8 +36,17 @@ def authenticate(server, session, envelope, mechanism, data):
     return AuthResult(success=ok, handled=False)
 
 
+tls = None
+if sys.argv[3:] != ["notls"]:
+    cert, key = os.path.join(outdir, "cert.pem"), os.path.join(outdir, "key.pem")
+    subprocess.run(["openssl", "req", "-x509", "-newkey", "rsa:2048", "-nodes", "-days", "1", "-subj",
+                    "/CN=localhost", "-keyout", key, "-out", cert], check=True, capture_output=True)
+    with open(os.path.join(outdir, "hash"), "wb") as f:
+        subprocess.run(["openssl", "x509", "-hash", "-noout", "-in", cert], check=True, stdout=f)
+    tls = ssl.create_default_context(ssl.Purpose.CLIENT_AUTH)
+    tls.load_cert_chain(cert, key)
 controller = Controller(Handler(), hostname="127.0.0.1", port=port,
-                        authenticator=authenticate, auth_require_tls=False)
+                        authenticator=authenticate, tls_context=tls)
 controller.start()
 print("ready", flush=True)
 threading.Event().wait()
