@@ -392,12 +392,19 @@ namespace Zenleno.Mail
 		{}
 
 		/// <summary>
+		/// The charset that the headers declare: iso-8859-1 when CharSet is empty.
+		/// </summary>
+		private System.Text.Encoding MailEncoding
+		{
+			get { return System.Text.Encoding.GetEncoding(_CharSet == "" ? "iso-8859-1" : _CharSet); }
+		}
+
+		/// <summary>
 		/// 将字符转换为BASE64格式字符
 		/// </summary>
 		private string Base64Encode(string estr)
 		{
-			// The text is encoded in the charset that the headers declare.
-			byte[] bytedata = System.Text.Encoding.GetEncoding(_CharSet == "" ? "iso-8859-1" : _CharSet).GetBytes(estr);
+			byte[] bytedata = MailEncoding.GetBytes(estr);
 			return System.Convert.ToBase64String(bytedata);
 		}
 
@@ -795,7 +802,7 @@ namespace Zenleno.Mail
 			// The blank line ends the part headers; everything after it is body.
 			Command += enter + enter ;
 
-			Command += Base64Encode(System.Text.Encoding.GetEncoding(_CharSet == "" ? "iso-8859-1" : _CharSet).GetBytes(this._Body)) + enter;
+			Command += Base64Encode(MailEncoding.GetBytes(this._Body)) + enter;
 			//发送附件
 			if (this._filename.Count > 0)
 			{
