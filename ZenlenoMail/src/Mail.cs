@@ -498,8 +498,7 @@ namespace Zenleno.Mail
 				logs += "******" + enter;
 			else
 				logs += Command;
-			byte[] WriteBuffer = new byte[1024];
-			WriteBuffer = System.Text.Encoding.Default.GetBytes(Command);
+			byte[] WriteBuffer = System.Text.Encoding.Default.GetBytes(Command);
 			try
 			{
 				ns.Write(WriteBuffer, 0, WriteBuffer.Length);
@@ -806,7 +805,7 @@ namespace Zenleno.Mail
 			//发送附件
 			if (this._filename.Count > 0)
 			{
-				string attchmentname = "";
+				string attachmentName = "";
 			
 				for ( int i = 0 ; i < this._filename.Count ; i++)
 				{
@@ -816,25 +815,24 @@ namespace Zenleno.Mail
 					{
 						// The name is the text after the last backslash: "C:\docs\a.txt" gives
 						// "a.txt".
-						attchmentname = (_filename[i].ToString()).Split('\\')[(_filename[i].ToString()).Split('\\').GetUpperBound(0)];
+						attachmentName = (_filename[i].ToString()).Split('\\')[(_filename[i].ToString()).Split('\\').GetUpperBound(0)];
 
 						Command += enter + enter;
 						Command += "--========galleriaMailNextPart0306240511========" + enter;
 					
-						FileStream fs = null;
-						fs = new FileStream(_filename[i].ToString(),FileMode.Open,FileAccess.Read);
+						FileStream fs = new FileStream(_filename[i].ToString(),FileMode.Open,FileAccess.Read);
 						// The whole file is held in memory. Convert.ToInt32 throws for files
 						// larger than int.MaxValue bytes.
-						byte[] m_Content = new byte[Convert.ToInt32(fs.Length)];
-						fs.Read(m_Content,0,(int)fs.Length);
+						byte[] content = new byte[Convert.ToInt32(fs.Length)];
+						fs.Read(content,0,(int)fs.Length);
 						fs.Close();
 						
 						Command += "Content-Type: application/octet-stream;" + enter;
-						Command += "  name=\"" + attchmentname + "\"" + enter;
+						Command += "  name=\"" + attachmentName + "\"" + enter;
 						Command += "Content-Transfer-Encoding: base64" + enter;
 						Command += "Content-Disposition: attachment;" + enter;
-						Command += "  filename=\"" + attchmentname + "\"" + enter + enter;
-						Command += Base64Encode(m_Content) + enter;
+						Command += "  filename=\"" + attachmentName + "\"" + enter + enter;
+						Command += Base64Encode(content) + enter;
 					}
 				}
 				Command += enter + enter;
