@@ -157,16 +157,16 @@ Public Class ValtaLorServices07
         Try
             request = WebRequest.Create(Url)
             response = request.GetResponse()
-            Dim reader As Stream = response.GetResponseStream()
+            Dim ResponseStream As Stream = response.GetResponseStream()
             ' The page is read as GB2312, and WriteFile saves it with the same encoding.
-            Dim html As StreamReader = New StreamReader(reader, Encoding.GetEncoding("GB2312"))
-            Dim Str As String = html.ReadToEnd()
-            reader.Close()
-            html.Close()
-            WriteFile(Info.RootUrl & InfoSys.IndexName, Str)
-            Str = Nothing
+            Dim Reader As StreamReader = New StreamReader(ResponseStream, Encoding.GetEncoding("GB2312"))
+            Dim Html As String = Reader.ReadToEnd()
+            ResponseStream.Close()
+            Reader.Close()
+            WriteFile(Info.RootUrl & InfoSys.IndexName, Html)
+            Html = Nothing
         Catch ex As Exception
-            WriteLog("生成首页静态错误:" & ex.Message.ToString)
+            WriteLog("生成首页静态错误:" & ex.Message)
         Finally
             If Not response Is Nothing Then response.Close()
         End Try
@@ -179,7 +179,7 @@ Public Class ValtaLorServices07
     ''' the job runs once per window and re-arms once the clock leaves it. The report is saved
     ''' before the clear so it still sees the month's hits; if saving it fails, nothing is cleared.
     ''' </summary>
-    Private Sub Timer2_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles ClearHitsTime.Elapsed
+    Private Sub ClearHitsTime_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles ClearHitsTime.Elapsed
         If Now.Hour = Info.ClearHitsTime And Now.Minute <= 1 Then
             If RunClear = True Then
                 RunClear = False
@@ -219,10 +219,10 @@ Public Class ValtaLorServices07
                     ' tiers are 100, 200, 300. The loop stops at the first tier that updates no
                     ' rows, or at 2000 tiers.
                     For i = 1 To 2000
-                        Dim g As Long = RunSqlPam("Ws_Web_UserTicket_Update", "消费:" & (i * InfoBook.VipTicketGain).ToString & "奖励月票数量添加成功!", i * InfoBook.VipTicketGain)
+                        Dim Rows As Long = RunSqlPam("Ws_Web_UserTicket_Update", "消费:" & (i * InfoBook.VipTicketGain).ToString & "奖励月票数量添加成功!", i * InfoBook.VipTicketGain)
                         ' RunSqlPam also returns 0 when the call fails, so an error ends the loop
                         ' too.
-                        If g = 0 Then
+                        If Rows = 0 Then
                             Exit For
                         End If
                     Next
@@ -236,10 +236,10 @@ Public Class ValtaLorServices07
     ''' <summary>
     ''' FileMode.Create replaces any existing file.
     ''' </summary>
-    Public Shared Sub WriteFile(ByVal FilePath As String, ByVal FileType As String) '生成html
+    Public Shared Sub WriteFile(ByVal FilePath As String, ByVal Content As String) '生成html
         Dim FileObj As New FileStream(FilePath, FileMode.Create, FileAccess.ReadWrite)
         Dim FileBin As New BinaryWriter(FileObj, Encoding.GetEncoding("GB2312"))
-        FileBin.Write(CType(FileType, Char()), 0, FileType.Length)
+        FileBin.Write(CType(Content, Char()), 0, Content.Length)
         FileBin.Close()
         FileObj.Close()
     End Sub
@@ -251,15 +251,15 @@ Public Class ValtaLorServices07
     Public Function Deserialize(ByVal Types As Type, ByVal Path As String) As Object
         Dim xmlFs As FileStream = Nothing
         Try
-            Dim soap As Object = String.Empty
+            Dim Loaded As Object
             xmlFs = New FileStream(Path, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
             Dim xms As XmlSerializer = New XmlSerializer(Types)
-            soap = xms.Deserialize(xmlFs)
+            Loaded = xms.Deserialize(xmlFs)
             xmlFs.Flush()
             xmlFs.Close()
-            Return soap
+            Return Loaded
         Catch e As Exception
-            WriteLog(e.Message.ToString())
+            WriteLog(e.Message)
             Return Activator.CreateInstance(Types)
         Finally
             If Not xmlFs Is Nothing Then xmlFs.Close()
@@ -270,23 +270,23 @@ Public Class ValtaLorServices07
     ''' SqlClass True uses Windows authentication; otherwise the configured user name and password
     ''' are used. Errors are logged, not thrown; returns whether the call succeeded.
     ''' </summary>
-    Private Function RunSql(ByVal str As String, ByVal megs As String) As Boolean
+    Private Function RunSql(ByVal Procedure As String, ByVal Message As String) As Boolean
         If Info.SqlClass = True Then
             SqlConn = (String.Format(SqlConns, Info.SqlHost, Info.SqlDataBase))
         Else
             SqlConn = (String.Format(SqlConn, Info.SqlHost, Info.SqlName, Info.SqlPass, Info.SqlDataBase))
         End If
-        Dim sqlcmd = New SqlClient.SqlCommand(str, New SqlClient.SqlConnection(SqlConn))
+        Dim sqlcmd = New SqlClient.SqlCommand(Procedure, New SqlClient.SqlConnection(SqlConn))
         sqlcmd.CommandType = CommandType.StoredProcedure
         ' Timeout in seconds, so long report and clear procedures are not cut off.
         sqlcmd.CommandTimeout = 9999
         Try
             sqlcmd.Connection.Open()
             sqlcmd.ExecuteNonQuery()
-            WriteLog(megs)
+            WriteLog(Message)
             RunSql = True
         Catch ex As Exception
-            WriteLog(ex.Message.ToString())
+            WriteLog(ex.Message)
         Finally
             sqlcmd.Connection.Close()
         End Try
@@ -296,27 +296,27 @@ Public Class ValtaLorServices07
     ''' <summary>
     ''' Returns the row count from ExecuteNonQuery, or 0 if the call fails.
     ''' </summary>
-    Private Function RunSqlPam(ByVal str As String, ByVal megs As String, ByVal upmoney As Integer) As Long
-        Dim chenck As Long = 0
+    Private Function RunSqlPam(ByVal Procedure As String, ByVal Message As String, ByVal upmoney As Integer) As Long
+        Dim Rows As Long = 0
         If Info.SqlClass = True Then
             SqlConn = (String.Format(SqlConns, Info.SqlHost, Info.SqlDataBase))
         Else
             SqlConn = (String.Format(SqlConn, Info.SqlHost, Info.SqlName, Info.SqlPass, Info.SqlDataBase))
         End If
-        Dim sqlcmd = New SqlClient.SqlCommand(str, New SqlClient.SqlConnection(SqlConn))
+        Dim sqlcmd = New SqlClient.SqlCommand(Procedure, New SqlClient.SqlConnection(SqlConn))
         sqlcmd.CommandType = CommandType.StoredProcedure
         sqlcmd.CommandTimeout = 9999
         sqlcmd.Parameters.Add(New SqlClient.SqlParameter("@upmoney", SqlDbType.Int)).Value = upmoney
         Try
             sqlcmd.Connection.Open()
-            chenck = sqlcmd.ExecuteNonQuery()
-            WriteLog(megs)
+            Rows = sqlcmd.ExecuteNonQuery()
+            WriteLog(Message)
         Catch ex As Exception
-            WriteLog(ex.Message.ToString())
+            WriteLog(ex.Message)
         Finally
             sqlcmd.Connection.Close()
         End Try
         sqlcmd.Dispose()
-        Return (chenck)
+        Return Rows
     End Function
 End Class

@@ -1,5 +1,5 @@
 ''' <summary>
-''' S3, S4 and S5: the service's timed jobs, run by mono-service with its clock set into each job's
+''' The service's timed jobs, run by mono-service with its clock set into each job's
 ''' window, against a page on 127.0.0.1 and the database behind the SQL Server stand-in.
 ''' </summary>
 <Collection("Service")>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' S1 and S2: the service itself, started and stopped in this process on settings in a temporary
+''' The service itself, started and stopped in this process on settings in a temporary
 ''' folder.
 ''' </summary>
 <Collection("Service")>
