@@ -18,7 +18,7 @@ for server in nginx fastcgi; do
 done
 [ "${1:-}" = stop ] && exit 0
 # The site reads its data through the SQL Server stand-in on 127.0.0.1:14330.
-bash ../002_AlveLin/database.sh
+bash ../AlveLin/database.sh
 dotnet build -v q -nologo src >/dev/null
 mkdir -p $run
 sed -e "s#@PORT@#$port#" -e "s#@FASTCGI@#$fastcgi#" -e "s#@RUN@#$run#" -e "s#@ROOT@#$PWD/src#" nginx.conf > $run/nginx.conf

@@ -5,7 +5,7 @@
 Public Module Database
 
     Public ReadOnly Root As String = FindRoot()
-    Private ReadOnly DatabaseUp As New Lazy(Of Boolean)(Function() Shell("bash", Path.Combine(Root, "002_AlveLin", "database.sh")) IsNot Nothing)
+    Private ReadOnly DatabaseUp As New Lazy(Of Boolean)(Function() Shell("bash", Path.Combine(Root, "AlveLin", "database.sh")) IsNot Nothing)
 
     Private Function FindRoot() As String
         Dim Folder As String = AppDomain.CurrentDomain.BaseDirectory

@@ -13,7 +13,7 @@ su postgres -c "psql -q -v ON_ERROR_STOP=1" <<'SQL'
 SELECT 'CREATE ROLE valtalor LOGIN PASSWORD ''valtalor''' WHERE NOT EXISTS (SELECT FROM pg_roles WHERE rolname = 'valtalor')\gexec
 SELECT 'CREATE DATABASE valtalor OWNER valtalor' WHERE NOT EXISTS (SELECT FROM pg_database WHERE datname = 'valtalor')\gexec
 SQL
-PGPASSWORD=valtalor PGOPTIONS="-c client_min_messages=warning" psql -q -h 127.0.0.1 -U valtalor -v ON_ERROR_STOP=1 -f 002_AlveLin/service/schema.sql valtalor
+PGPASSWORD=valtalor PGOPTIONS="-c client_min_messages=warning" psql -q -h 127.0.0.1 -U valtalor -v ON_ERROR_STOP=1 -f AlveLin/service/schema.sql valtalor
 if ! (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null; then
     dotnet build -v q -nologo stubs/SqlServer >/dev/null 9>&-
     nohup mono stubs/SqlServer/bin/Debug/net48/SqlServer.exe 14330 >/tmp/sqlserver-stand-in.log 2>&1 9>&- &
