@@ -8,10 +8,10 @@ Partial Public Class transparentGifClass
     Inherits System.Web.UI.Page
 
     ''' <summary>
-    ''' Load is wired here by hand, so Form1_Load runs on every request.
+    ''' Load is wired here by hand, so Page_Load runs on every request.
     ''' </summary>
     Public Sub New()
-        AddHandler MyBase.Load, AddressOf Form1_Load
+        AddHandler MyBase.Load, AddressOf Page_Load
     End Sub
 
     Shared Sub New()
@@ -21,7 +21,7 @@ Partial Public Class transparentGifClass
     ''' <summary>
     ''' Answers with a one-pixel GIF whose background colour, palette entry 0, is transparent.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Page_Load(ByVal sender As Object, ByVal e As EventArgs)
         Dim Gif As New System.Drawing.Bitmap(1, 1, PixelFormat.Format8bppIndexed)
         Dim Palette As ColorPalette = Gif.Palette
         Palette.Entries(0) = System.Drawing.Color.FromArgb(0, 255, 255, 255)

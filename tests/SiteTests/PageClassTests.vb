@@ -1,7 +1,7 @@
 Imports ValtaLor.Provider
 
 ''' <summary>
-''' W7, W8 and W10: what the pages build on, through the classes themselves.
+''' What the pages build on, through the classes themselves.
 ''' </summary>
 Public Class PageClassTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' W1-W6 and W9: the site's pages and handlers, reached over HTTP as its users reach them.
+''' The site's pages and handlers, reached over HTTP as its users reach them.
 ''' </summary>
 Public Class SiteTests
     Implements IClassFixture(Of Site)
