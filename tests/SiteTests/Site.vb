@@ -1,5 +1,5 @@
 ''' <summary>
-''' The site as its users reach it: started once by 003_ValtaLorUI/start.sh on its own port.
+''' The site as its users reach it: started once by ValtaLorUI/start.sh on its own port.
 ''' </summary>
 Public NotInheritable Class Site
     Implements IDisposable
@@ -9,7 +9,7 @@ Public NotInheritable Class Site
     Public ReadOnly Client As New HttpClient(New HttpClientHandler() With {.AllowAutoRedirect = False, .UseCookies = False})
 
     Public Sub New()
-        Root = Path.Combine(Database.Root, "003_ValtaLorUI", "src")
+        Root = Path.Combine(Database.Root, "ValtaLorUI", "src")
         Script("")
         Client.BaseAddress = New Uri("http://127.0.0.1:" & Port & "/")
         Client.Timeout = TimeSpan.FromMinutes(5)

@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Starts the site: fastcgi-mono-server4 serving src/ with the built assemblies in src/bin, behind
 # nginx on 127.0.0.1:${SITE_PORT:-8080}
-# (fastcgi on that port + 1000). Stop it with: bash 003_ValtaLorUI/start.sh stop
+# (fastcgi on that port + 1000). Stop it with: bash ValtaLorUI/start.sh stop
 set -euo pipefail
 cd "$(dirname "$0")"
 port=${SITE_PORT:-8080}
