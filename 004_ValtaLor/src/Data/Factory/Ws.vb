@@ -59,7 +59,7 @@ Partial Public MustInherit Class Ws
     Public MustOverride Function PageCountSortW(ByVal PageInationSort As PageInationSort, ByVal Wheres As String) As Long
     Public MustOverride Function PageListViewSortW(ByVal PageInationSort As PageInationSort, ByVal Wheres As String) As IDataReader
 
-    Public MustOverride Sub MakeXml(ByVal ids As Integer, ByVal FileName As String, ByVal Pname As String, ByVal SavaPath As String)
+    Public MustOverride Sub MakeXml(ByVal ids As Integer, ByVal FileName As String, ByVal Pname As String, ByVal SavePath As String)
     Public MustOverride Function GetForumRunText(ByVal i As Integer, ByVal Classint As Short, ByVal DvNum As Integer, ByVal RunUrl As String, ByVal Title As String) As Object
     Public MustOverride Function NoContent(ByVal Classint As Integer) As String
     Public MustOverride Function WaterMark(ByVal NewFileName As String, ByVal FilesExtName As String, ByVal SavePath As String, ByVal DelNum As Short, ByVal TransparentState As Short, ByVal InfoSys As SysInfo) As String
@@ -415,7 +415,7 @@ Partial Public MustInherit Class Ws
     Public MustOverride Sub GetDataRuleErrLogDelete(ByVal ids As Integer)
     Public MustOverride Sub GetDataRuleErrLogDeleteAll()
 
-    Public MustOverride Function GetDataBookChapterInsert(ByVal B As Ws_BookList, ByVal M As Ws_BookChapter, ByVal ImgSate As Boolean, ByVal ImgList As ArrayList, ByVal GetImg As Boolean, ByVal UserID As Long, ByVal InfoSys As SysInfo, ByVal InfoBook As BookInfo) As Long
+    Public MustOverride Function GetDataBookChapterInsert(ByVal B As Ws_BookList, ByVal M As Ws_BookChapter, ByVal ImgState As Boolean, ByVal ImgList As ArrayList, ByVal GetImg As Boolean, ByVal UserID As Long, ByVal InfoSys As SysInfo, ByVal InfoBook As BookInfo) As Long
     Public MustOverride Sub GetDataDownImg(ByVal HostUrl As String, ByVal ImgUrl As String, ByVal SavePath As String, ByVal FileName As String)
 
     '=========================友情连接=================================
@@ -548,7 +548,7 @@ Partial Public MustInherit Class Ws
     Public MustOverride Function WebUserRegterInsert(ByVal U As Ws_UserPro, ByVal Ue As Ws_UserProInfo, ByVal InfoSys As SysInfo, ByVal InfoUser As UserInfo) As Long
     Public MustOverride Sub WebUserProUpdateWid(ByVal uid As Long, ByVal wid As Long)
     '=================================找回密码============================================
-    Public MustOverride Function WebUserProForgetPassSelect(ByVal ByValUserName As String) As Ws_UserPro
+    Public MustOverride Function WebUserProForgetPassSelect(ByVal UserName As String) As Ws_UserPro
     '===================================用户升级==========================================
     Public MustOverride Function WebUserGroupSelect(ByVal ids As Integer) As Ws_UserGroup
     Public MustOverride Function WebUserGroupSelectUp(ByVal ids As Integer) As Ws_UserGroup

@@ -44,7 +44,7 @@ Public NotInheritable Class SqlServers
     Public Overrides Function PageListViewSortW(ByVal PageInationSort As PageInationSort, ByVal Wheres As String) As IDataReader
         Throw New NotSupportedException()
     End Function
-    Public Overrides Sub MakeXml(ByVal ids As Integer, ByVal FileName As String, ByVal Pname As String, ByVal SavaPath As String)
+    Public Overrides Sub MakeXml(ByVal ids As Integer, ByVal FileName As String, ByVal Pname As String, ByVal SavePath As String)
         Throw New NotSupportedException()
     End Sub
     Public Overrides Function GetForumRunText(ByVal i As Integer, ByVal Classint As Short, ByVal DvNum As Integer, ByVal RunUrl As String, ByVal Title As String) As Object
@@ -752,7 +752,7 @@ Public NotInheritable Class SqlServers
     Public Overrides Sub GetDataRuleErrLogDeleteAll()
         Throw New NotSupportedException()
     End Sub
-    Public Overrides Function GetDataBookChapterInsert(ByVal B As Ws_BookList, ByVal M As Ws_BookChapter, ByVal ImgSate As Boolean, ByVal ImgList As ArrayList, ByVal GetImg As Boolean, ByVal UserID As Long, ByVal InfoSys As SysInfo, ByVal InfoBook As BookInfo) As Long
+    Public Overrides Function GetDataBookChapterInsert(ByVal B As Ws_BookList, ByVal M As Ws_BookChapter, ByVal ImgState As Boolean, ByVal ImgList As ArrayList, ByVal GetImg As Boolean, ByVal UserID As Long, ByVal InfoSys As SysInfo, ByVal InfoBook As BookInfo) As Long
         Throw New NotSupportedException()
     End Function
     Public Overrides Sub GetDataDownImg(ByVal HostUrl As String, ByVal ImgUrl As String, ByVal SavePath As String, ByVal FileName As String)
@@ -1031,7 +1031,7 @@ Public NotInheritable Class SqlServers
     Public Overrides Sub WebUserProUpdateWid(ByVal uid As Long, ByVal wid As Long)
         Throw New NotSupportedException()
     End Sub
-    Public Overrides Function WebUserProForgetPassSelect(ByVal ByValUserName As String) As Ws_UserPro
+    Public Overrides Function WebUserProForgetPassSelect(ByVal UserName As String) As Ws_UserPro
         Throw New NotSupportedException()
     End Function
     Public Overrides Function WebUserGroupSelect(ByVal ids As Integer) As Ws_UserGroup
