@@ -1,6 +1,6 @@
 -- The site database's tables and stored procedures that the service and the site call, written
 -- for PostgreSQL. The SQL Server stand-in (stubs/SqlServer) calls each procedure as a function and
--- hands on its rows, or its result as the call's row count. Columns come from 004's models.
+-- hands on its rows, or its result as the call's row count. Columns come from ValtaLor's models.
 
 CREATE TABLE IF NOT EXISTS ws_booklist (
     id serial PRIMARY KEY,
